@@ -1,0 +1,59 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents La10 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TPage1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents led_id As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents PingID As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents CTA1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ATO255 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tool6 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TZ1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TZ9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool5 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TF1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TF9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool4 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TT1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TT9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TS1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS8 As System.Windows.Forms.ToolStripButton
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TS9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TA1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TA9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tool1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TR1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TR2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TR3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TR4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TR5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ATO2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CTR1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RtfTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TxTTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PiTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GIFTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimeTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DTTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CTS1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents S1Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S2Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S3Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S4Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S5Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S6Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CTT1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ST1Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ST2Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ST3Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ST4Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ST5Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ST6Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CTF1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents F3Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F4Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F5Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F1Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F2Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F6Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F7Tool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SysI As System.Windows.Forms.ImageList
+    Friend WithEvents led_pag As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents RTF1 As System.Windows.Forms.RichTextBox
+End Class
