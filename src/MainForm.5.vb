@@ -496,4 +496,10 @@ Partial Public Class MainForm
             CTT1.Show(Panel2, Estr)
         End If
     End Sub
+
+    Public Sub Gif_Boolean(ByVal no As Integer, ByVal flag As Boolean)
+    End Sub
+
+    Public Sub Stoptimer(ByVal id As Integer)
+    End Sub
 End Class

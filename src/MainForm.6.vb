@@ -72,7 +72,7 @@ Partial Public Class MainForm
             End If
             Hexsj = Hexsj & Sengd_Date
 
-            Sengd_Date = Day(Now)
+            Sengd_Date = DateAndTime.Day(Now)
             If Val(Sengd_Date) < 16 Then
                 Sengd_Date = "0" & Hex(Val(Sengd_Date))
             Else
@@ -540,5 +540,12 @@ aaa:
             led_pag.SelectedIndex = 9
         End If
 
+    End Sub
+
+    Public Function Pic_Ture(ByVal path As String, ByVal no As Integer) As Boolean
+        Return False
+    End Function
+
+    Private Sub fsong()
     End Sub
 End Class

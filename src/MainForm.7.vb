@@ -375,4 +375,20 @@ Partial Public Class MainForm
 
 #End Region
 
+
+    Public Function HEX_4W(ByVal n As Integer) As String
+        Return ""
+    End Function
+
+    Public Sub TXT_ZY_PIC(ByVal rtf As String)
+    End Sub
+
+    Public Sub TEXT_PIC(ByVal rtf As String)
+    End Sub
+
+    Public Sub TXT_ZY_PIC1_ZK(ByVal text As String)
+    End Sub
+
+    Public Sub TXT_PIC1_HID(ByVal text As String, ByVal align As Integer)
+    End Sub
 End Class

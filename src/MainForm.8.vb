@@ -582,4 +582,20 @@ Errorzxz:
         Usa_Zy = dataHex
     End Function
 
+
+    Public Sub ReadAndWriteToDevice(ByVal hex As String)
+    End Sub
+
+    Public Sub Fa_LEDclear()
+    End Sub
+
+    Public Function Fa_LEDSave() As String
+        Return ""
+    End Function
+
+    Public Sub TXT_ZY_PIC1(ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal point As Point)
+    End Sub
+
+    Public Sub TXT_PIC1(ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal point As Point, ByVal align As Integer)
+    End Sub
 End Class

@@ -89,4 +89,8 @@ Partial Public Class MainForm
     Dim mRecvByte As Byte()
     Dim strData As String
     Dim strDat As String
+
+    Public Function GetStringSize(ByVal vText As String, ByRef vFont As Font) As Size
+        Return Size.Empty
+    End Function
 End Class

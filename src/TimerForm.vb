@@ -414,10 +414,10 @@ Public Class TimerForm
             Case "m"
                 Time_String = Data_En((Month(Now)), 0)
             Case "D"
-                If Day(Now) < 10 Then
-                    Time_String = "0" & CStr(Day(Now))
+                If DateAndTime.Day(Now) < 10 Then
+                    Time_String = "0" & CStr(DateAndTime.Day(Now))
                 Else
-                    Time_String = CStr(Day(Now))
+                    Time_String = CStr(DateAndTime.Day(Now))
                 End If
             Case "W"
                 Time_String = Week_En(Weekday(Now, 1), 1)
