@@ -498,7 +498,7 @@ ErrorExit:
             GroupBox2.Enabled = True
         End If
     End Sub
-    Dim SySpath As String = Application.StartupPath & "\System.ini"
+    Dim SySpath As String = My.Application.Info.DirectoryPath & "\System.ini"
     Dim Usa_Data_Char As String = ""
     ''' <summary>
     ''' Timer1 is the reply timeout. Each send starts it, and a matching reply or this tick stops

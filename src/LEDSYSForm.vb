@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class LEDSysForm
 
-    Dim path As String = Application.StartupPath & "\System.ini"
+    Dim path As String = My.Application.Info.DirectoryPath & "\System.ini"
     Dim Hexsj As String
     Dim mRecvByte As Byte()
     Dim strData As String

@@ -53,7 +53,7 @@ Partial Public Class MainForm
 	''' <summary>
 	''' StartupPath has no trailing separator, hence the leading backslash.
 	''' </summary>
-	Private SySpath As String = System.Windows.Forms.Application.StartupPath + "\System.ini"
+	Private SySpath As String = My.Application.Info.DirectoryPath + "\System.ini"
 	Private SendData_DF_Ci As Short = 0 ' SendDataCi 动画发数据时有用
 	Private FaLED_data(16) As String ' 发送数据
 	Private FaIcom(10) As Short ' 发送数据 图标

@@ -318,7 +318,44 @@ A:
         If led_pag.Focused = True Or led_id.Focused = True Then PictureBox1.Focus()
     End Sub
     Public Sub Window_Show()
+        Dim pics() As PictureBox = {PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6, PictureBox7, PictureBox8, PictureBox9, PictureBox10}
+        Dim trs() As ToolStripButton = {TR1, TR2, TR3, TR4, TR5, TR6, TR7, TR8, TR9, TR10}
+        Dim tas() As ToolStripButton = {TA1, TA2, TA3, TA4, TA5, TA6, TA7, TA8, TA9, TA10}
+        Dim tss() As ToolStripButton = {TS1, TS2, TS3, TS4, TS5, TS6, TS7, TS8, TS9, TS10}
+        Dim tts() As ToolStripButton = {TT1, TT2, TT3, TT4, TT5, TT6, TT7, TT8, TT9, TT10}
+        Dim tfs() As ToolStripButton = {TF1, TF2, TF3, TF4, TF5, TF6, TF7, TF8, TF9, TF10}
+        Dim tzs() As ToolStripButton = {TZ1, TZ2, TZ3, TZ4, TZ5, TZ6, TZ7, TZ8, TZ9, TZ10}
+        For n As Integer = 1 To 10
+            YULAN_Pic(n) = pics(n - 1)
+            TR_TR(n) = trs(n - 1) : TA_TA(n) = tas(n - 1) : TS_TS(n) = tss(n - 1)
+            TT_TT(n) = tts(n - 1) : TF_TF(n) = tfs(n - 1) : TZ_TZ(n) = tzs(n - 1)
+        Next
+    End Sub
 
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim SystemIniFili As String = My.Application.Info.DirectoryPath + "\System.ini"
+        Dim lang As String = GetINI("System", "Language", "", SystemIniFili)
+        LanguageFile = My.Application.Info.DirectoryPath + "\Language\" + IIf(lang = "", "English.ini", lang)
+        LED_Type = GetINI("System", "LED_Type", "", SystemIniFili)
+        If LED_Type = "" Then LED_Type = Trim(Mid(Type1.Text, InStr(Type1.Text, ":") + 1, 1))
+        LED_X = 32 + 16 * Val(GetINI("System", "LED_X", "", SystemIniFili))
+        LED_Y = 8 * (Val(GetINI("System", "LED_Y", "", SystemIniFili)) + 1)
+        SysText_ini()
+        Window_Show()
+        Font_Str = (From f In System.Drawing.FontFamily.Families Select f.Name).ToArray()
+        Font_CoBx.DropDownStyle = ComboBoxStyle.DropDownList
+        Font_CoBx.Items.AddRange(Font_Str)
+        If IO.File.Exists(DataFile) Then RTF1.Text = IO.File.ReadAllText(DataFile)
+        On_ini = True
+        led_pag.Enabled = (LED_Type = "F") : TPage1.Enabled = led_pag.Enabled : TPage2.Enabled = led_pag.Enabled
+        Dim pag As Integer = Val(GetINI("System", "LED_Pag", "", SystemIniFili))
+        If led_pag.SelectedIndex = pag Then
+            LED_Page = pag
+            La_Text()
+            Program_ini()
+        Else
+            led_pag.SelectedIndex = pag
+        End If
     End Sub
     Public Sub Program_ini()
         Dim RTF_Tles, TTS As String

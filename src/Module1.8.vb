@@ -339,8 +339,8 @@ QQS:
         zh = ""
         ' Both font files are reread on every call, so the glyph lookups below always find them
         ' loaded.
-        HexData_EW(System.Windows.Forms.Application.StartupPath + "\WorkData\FontsData\ASC12")
-        HexData_ZW(System.Windows.Forms.Application.StartupPath + "\WorkData\FontsData\HZK11")
+        HexData_EW(My.Application.Info.DirectoryPath + "\WorkData\FontsData\ASC12")
+        HexData_ZW(My.Application.Info.DirectoryPath + "\WorkData\FontsData\HZK11")
         For i = 1 To Strs.Length
             zh = Mid(Strs, i, 1)
             If zh = "~" Then

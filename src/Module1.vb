@@ -50,7 +50,7 @@ Partial Module Module1
 
     Public ICT_L As Short = 0
     Public DataRTF_Data As String = ""
-    Public ZKpath As String = Application.StartupPath & "\LZCKY.dll"
+    Public ZKpath As String = My.Application.Info.DirectoryPath & "\LZCKY.dll"
 
     Public TDW_ci, TDW_color, TDW_Acton, TDW_StopTimer As Short
     Public YULAN_Pic(11) As PictureBox
@@ -712,6 +712,7 @@ L0:
     ''' The result is never assigned, so this always returns 0.
     ''' </summary>
     Public Function ReduceMemory() As Short
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Function
         With System.Diagnostics.Process.GetCurrentProcess()
             .MinWorkingSet = New IntPtr(5)
         End With

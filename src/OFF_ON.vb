@@ -3,7 +3,7 @@ Public Class OFF_ON
     Dim Hexsj As String
     Private mRecvByte() As Byte
     Dim strData, strDat As String
-    Dim SySpath As String = Application.StartupPath & "\System.ini"
+    Dim SySpath As String = My.Application.Info.DirectoryPath & "\System.ini"
     Dim Usa_Data_Char As String = ""
 
     ''' <summary>

@@ -534,7 +534,7 @@ err:
 
             Call RTF_Save(LED_No)
             Call Pic_Text(LED_No, RichTextBox1.Rtf, Y_ID.Text)
-            MainForm.RTF1.SaveFile(DataFile)
+            IO.File.WriteAllText(DataFile, MainForm.RTF1.Text)
 
         Else
             ' Clearing the text resets the slot's picture settings to fixed defaults and deletes

@@ -11,7 +11,7 @@ Public Class SysForm
     Dim KJ_ON As Boolean
 
     Public Sub New()
-        path = Application.StartupPath & "\System.ini"
+        path = My.Application.Info.DirectoryPath & "\System.ini"
         Compt = False
         ComS = False
         Com_END = False

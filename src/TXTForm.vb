@@ -181,7 +181,7 @@ Callout:
             TXT_Save(LED_No)
             Dim bm As System.Drawing.Bitmap = Pil_TXT_BMP(TextBox1.Text, TextBox1.Font, TextBox1.ForeColor, New Point(-3, 0), 0)
             Pic_ID(LED_No, bm)
-            MainForm.RTF1.SaveFile(DataFile)
+            IO.File.WriteAllText(DataFile, MainForm.RTF1.Text)
         Else
             ' sta is 0 or 2 on every path above, so empty text always clears the screen.
             If sta = 2 Or sta = 0 Then
