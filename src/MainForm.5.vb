@@ -96,7 +96,7 @@ Partial Public Class MainForm
         TA_TA(Acton_judge).Image = SysA.Images.Item(Inx)
         TA_TA(Acton_judge).ToolTipText = Cons
     End Function
-    Private Sub ATO255_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ATO2.Click, ATO255.Click
+    Private Sub ATO255_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ATO2.Click, ATO255.Click, ATO3.Click, ATO4.Click, ATO5.Click, ATO6.Click, ATO7.Click, ATO8.Click, ATO9.Click, ATO19.Click, ATO21.Click, ATO22.Click
         Dim Po As Integer
         Dim str As Int16
         Dim Acto0 As Integer
@@ -498,8 +498,63 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub Gif_Boolean(ByVal no As Integer, ByVal flag As Boolean)
+        Gif_bo(no - 1) = flag
     End Sub
 
+    ' Only the row whose effect menu is open plays a preview, so any id stops it.
     Public Sub Stoptimer(ByVal id As Integer)
+        ActTimer.Enabled = False
+    End Sub
+    ' Hovering an effect plays it in ActPil1 with the row's preview ("LED" when the row has none),
+    ' one step per tick. Random plays the other effects in turn.
+    Private WithEvents ActTimer As New System.Windows.Forms.Timer With {.Interval = 80}
+    Private ActNo, ActStep As Integer
+    Private Sub ATO255_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ATO2.MouseMove, ATO255.MouseMove, ATO3.MouseMove, ATO4.MouseMove, ATO5.MouseMove, ATO6.MouseMove, ATO7.MouseMove, ATO8.MouseMove, ATO9.MouseMove, ATO19.MouseMove, ATO21.MouseMove, ATO22.MouseMove
+        Dim n As Integer = Val(Replace(CType((sender), System.Windows.Forms.ToolStripMenuItem).Name, "ATO", ""))
+        If n = 255 Then n = 1
+        If n <> ActNo Or ActTimer.Enabled = False Then
+            ActNo = n : ActStep = 0
+            ActPil1.Visible = True
+            ActTimer.Enabled = True
+        End If
+    End Sub
+    Private Sub ActTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActTimer.Tick
+        Dim W As Integer = ActPil1.ClientSize.Width, H As Integer = ActPil1.ClientSize.Height
+        Dim X, Y As Integer, K As Integer = ActStep Mod 20, n As Integer = ActNo
+        Dim bmp As New Bitmap(W, H), g As Graphics = Graphics.FromImage(bmp)
+        If n = 1 Then n = {2, 3, 4, 5, 6, 7, 8, 9, 19, 21, 22}((ActStep \ 20) Mod 11)
+        g.Clear(Color.Black)
+        Select Case n
+            Case 3 : X = W - K * W \ 10
+            Case 4 : X = K * W \ 10 - W
+            Case 5 : X = Math.Max(0, W - K * W \ 10)
+            Case 6 : X = Math.Min(0, K * W \ 10 - W)
+            Case 7 : Y = Math.Max(0, H - K * H \ 10)
+            Case 8 : Y = Math.Min(0, K * H \ 10 - H)
+            Case 9 : g.SetClip(New Rectangle(W \ 2 - K * W \ 20, 0, K * W \ 10, H))
+            Case 21 : If K Mod 4 > 1 Then X = W
+            Case 22 : X = (K Mod 2) * 4 - 2
+        End Select
+        If YULAN_Pic(LED_No).Image Is Nothing Then
+            g.DrawString("LED", Font, Brushes.Yellow, X + W \ 3, Y + H \ 3)
+        Else
+            g.DrawImage(YULAN_Pic(LED_No).Image, X, Y + H \ 4)
+        End If
+        ' Snow: flakes that thin out until the picture stands.
+        If n = 19 Then
+            For i As Integer = 1 To (19 - K) * 8
+                bmp.SetPixel(Int(Rnd() * W), Int(Rnd() * H), Color.White)
+            Next
+        End If
+        g.Dispose()
+        If ActPil1.Image IsNot Nothing Then ActPil1.Image.Dispose()
+        ActPil1.Image = bmp
+        ActStep = ActStep + 1
+    End Sub
+    ' The preview ends when the effect menu closes, the speed menu opens or the mouse is back on
+    ' the window.
+    Private Sub CTA1_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles CTA1.Closed, CTS1.Opening, Me.MouseMove
+        Stoptimer(LED_No + (LED_Page * 10))
+        ActPil1.Visible = False
     End Sub
 End Class

@@ -580,7 +580,12 @@ aaa:
     End Sub
 
     Public Function Pic_Ture(ByVal path As String, ByVal no As Integer) As Boolean
-        Return False
+        Try
+            Image.FromFile(path).Dispose()
+            Return True
+        Catch
+            Return False
+        End Try
     End Function
 
     Private Sub fsong()
