@@ -114,6 +114,9 @@ Public Class RowTests
                          f.CTA1.Close()
                          UiThread.Pump(100)
                          Assert.False(f.ActPil1.Visible)
+                         first = f.ActPil1.Image
+                         UiThread.Pump(200)
+                         Assert.Same(first, f.ActPil1.Image)
                      End Sub)
     End Sub
 
