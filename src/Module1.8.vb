@@ -6,10 +6,10 @@ Partial Module Module1
     Function FONT_Find(ByVal ZKstr As String) As String
         On Error GoTo OCERR
         Font_CoBx.Text = ZKstr  '设置要查找的字体名称
-        ' An empty read-back means the name was not taken, so the fallback is Arial and then the
-        ' first entry, as on any error.
+        ' An empty read-back means the name was not taken, so the fallback is Arial (the font
+        ' standing in for it where Arial is not installed) and then the first entry, as on any error.
         If Font_CoBx.Text = "" Then
-            Font_CoBx.Text = "Arial"
+            Font_CoBx.Text = New Font("Arial", 9).Name
             If Font_CoBx.Text = "" Then
                 Font_CoBx.SelectedIndex = 0
             End If

@@ -151,7 +151,7 @@ Partial Class TXTgifForm
         Me.X_ID.Maximum = New Decimal(New Integer() {8, 0, 0, 0})
         Me.X_ID.Minimum = New Decimal(New Integer() {8, 0, 0, -2147483648})
         Me.X_ID.Name = "X_ID"
-        Me.X_ID.Size = New System.Drawing.Size(40, 21)
+        Me.X_ID.Size = New System.Drawing.Size(48, 21)
         Me.X_ID.TabIndex = 1
         Me.X_ID.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -168,7 +168,7 @@ Partial Class TXTgifForm
         Me.Y_ID.Maximum = New Decimal(New Integer() {8, 0, 0, 0})
         Me.Y_ID.Minimum = New Decimal(New Integer() {8, 0, 0, -2147483648})
         Me.Y_ID.Name = "Y_ID"
-        Me.Y_ID.Size = New System.Drawing.Size(40, 21)
+        Me.Y_ID.Size = New System.Drawing.Size(48, 21)
         Me.Y_ID.TabIndex = 2
         Me.Y_ID.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -176,7 +176,7 @@ Partial Class TXTgifForm
         '
         Me.Color1.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.Color1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Color1.Location = New System.Drawing.Point(200, 42)
+        Me.Color1.Location = New System.Drawing.Point(210, 42)
         Me.Color1.MaxDropDownItems = 12
         Me.Color1.Name = "Color1"
         Me.Color1.Size = New System.Drawing.Size(49, 22)
@@ -186,7 +186,7 @@ Partial Class TXTgifForm
         '
         Me.GifAction.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.GifAction.Items.AddRange(New Object() {"Modern Mini", "Multi Mini", "Size 1", "Size 2", "Size 3", "Mix 2", "Mix 3"})
-        Me.GifAction.Location = New System.Drawing.Point(260, 42)
+        Me.GifAction.Location = New System.Drawing.Point(270, 42)
         Me.GifAction.Name = "GifAction"
         Me.GifAction.Size = New System.Drawing.Size(120, 22)
         Me.GifAction.TabIndex = 4

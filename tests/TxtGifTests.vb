@@ -77,6 +77,11 @@ Public Class TxtGifTests
                          DataRTF_Data = "800020301100080801052[GTFONT]Arial[GTFONT][GTEXT]AB[GTEXT]"
                          Assert.Equal(25 * 16 * 32, TxTGif_data(1).Length)
                          Assert.Equal(25, TDW_ci)
+                         ' Style 7 lays no frame over the text: right-aligned "AB" lights only the right half.
+                         Dim b As Bitmap = newstm32.My.MyProject.Forms.TXTgifForm.TxT_Gif_Paly2_BMP(1, 1, 1, 1, 2, New Font("Arial", 11), 0, 0, Color.Red, 7)
+                         Dim lit = Function(x0 As Integer) Enumerable.Range(x0, 32).Any(Function(x) Enumerable.Range(0, 16).Any(Function(y) b.GetPixel(x, y).R > 158))
+                         Assert.True(lit(32))
+                         Assert.False(lit(0))
                          DataRTF_Data = "800020301100080801052[GTFONT]Arial[GTFONT][GTEXT]" & String.Join(" ", Enumerable.Repeat("WWW", 12)) & "[GTEXT]"
                          TxTGif_data(1)
                          Assert.True(TDW_ci >= 50, "a long line wraps into several screens")
