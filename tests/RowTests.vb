@@ -128,12 +128,10 @@ Public Class RowTests
                          Assert.True(f.DelTool.Enabled)
                          Dim t As New Timer With {.Interval = 300, .Enabled = True}
                          AddHandler t.Tick, Sub()
-                                                For Each m As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                                    If Not TypeOf m Is MainForm Then m.DialogResult = DialogResult.Yes
-                                                Next
+                                                t.Dispose()
+                                                Application.OpenForms.Cast(Of Form).Last().DialogResult = DialogResult.Yes
                                             End Sub
                          f.DelTool.PerformClick()
-                         t.Dispose()
                          Assert.Null(Rec(f, 4))
                          Assert.False(f.TA4.Enabled)
                          Assert.Equal(1, Ix(f.TZ4))
