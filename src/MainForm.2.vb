@@ -79,5 +79,113 @@ Partial Public Class MainForm
 	Private StrData1 As String = ""
 	Private Eixt As Integer = 3
 	Private Gund As Integer = 0
+	''' <summary>
+	''' The program file that Open or Save As last named, where Save writes. DataFile stays the work
+	''' copy that the editors write and the next start reads.
+	''' </summary>
+	Private LED_File As String = ""
+
+    Private Sub NewFile1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewFile1.Click
+        RTF1.Text = ""
+        LED_File = ""
+        La_Text()
+        Program_ini()
+    End Sub
+
+    Private Sub OpenFile1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFile1.Click
+        Dim openFileDialog As New OpenFileDialog()
+        openFileDialog.Filter = "LED files (*.LEDF)|*.LEDF"
+        If openFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            LED_File = openFileDialog.FileName
+            RTF1.Text = IO.File.ReadAllText(LED_File)
+            La_Text()
+            Program_ini()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Save asks for a name only while the program has none, Save As always.
+    ''' </summary>
+    Private Sub SaveFile1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFile1.Click, asSaveFile1.Click
+        If sender Is asSaveFile1 Or LED_File = "" Then
+            Dim saveFileDialog As New SaveFileDialog()
+            saveFileDialog.Filter = "LED files (*.LEDF)|*.LEDF"
+            If saveFileDialog.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+            LED_File = saveFileDialog.FileName
+        End If
+        IO.File.WriteAllText(LED_File, RTF1.Text)
+    End Sub
+
+    ''' <summary>
+    ''' LTOOLS1 to LTOOLS3 name the shipped files, LTOOLS4 to LTOOLS15 carry the name of a further
+    ''' file, and LTOOLS0 picks by the system culture. The choice is kept in System.ini for the next
+    ''' start and shown at once.
+    ''' </summary>
+    Private Sub LTOOLS0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTOOLS0.Click, LTOOLS1.Click, LTOOLS2.Click, LTOOLS3.Click, LTOOLS4.Click, LTOOLS5.Click, LTOOLS6.Click, LTOOLS7.Click, LTOOLS8.Click, LTOOLS9.Click, LTOOLS10.Click, LTOOLS11.Click, LTOOLS12.Click, LTOOLS13.Click, LTOOLS14.Click, LTOOLS15.Click
+        Dim lang As String = CType(sender, ToolStripMenuItem).Text & ".ini"
+        Select Case CType(sender, ToolStripMenuItem).Name
+            Case "LTOOLS0"
+                ' The culture's LCID has the numbers GetSystemDefaultLCID gives on Windows.
+                Select Case Globalization.CultureInfo.CurrentCulture.LCID
+                    Case 2052, 4100 : lang = "Simplified Chinese.ini"
+                    Case 1028, 3076, 5124 : lang = "Traditional Chinese.ini"
+                    Case Else : lang = "English.ini"
+                End Select
+            Case "LTOOLS1" : lang = "English.ini"
+            Case "LTOOLS2" : lang = "Simplified Chinese.ini"
+            Case "LTOOLS3" : lang = "Traditional Chinese.ini"
+        End Select
+        LanguageFile = My.Application.Info.DirectoryPath + "\Language\" + lang
+        WriteINI("System", "Language", lang, SySpath)
+        SysText_ini()
+        La_Text()
+        Program_ini()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the other language files of the folder in LTOOLS4 to LTOOLS15 and hides the rest.
+    ''' </summary>
+    Private Sub LanguageT_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageT.DropDownOpening
+        Dim n As Integer = 4
+        For Each f As String In IO.Directory.GetFiles(My.Application.Info.DirectoryPath + "\Language", "*.ini")
+            f = IO.Path.GetFileNameWithoutExtension(f)
+            If n <= 15 And f <> "English" And f <> "Simplified Chinese" And f <> "Traditional Chinese" Then
+                LanguageT.DropDownItems("LTOOLS" & n).Text = f
+                n += 1
+            End If
+        Next
+        For i As Integer = 4 To 15
+            LanguageT.DropDownItems("LTOOLS" & i).Visible = (i < n)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A12Tool gives "A", B16Tool "B" and so on, and ToolType steps to the next of A, B, C and F.
+    ''' Only A is the 48x12 sign, and only F pages through its programs; other types stay on page 1.
+    ''' </summary>
+    Private Sub A12Tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolType.Click, A12Tool.Click, B16Tool.Click, C16Tool.Click, F16Tool.Click
+        Dim t As String = Mid(CType(sender, ToolStripMenuItem).Name, 1, 1)
+        If sender Is ToolType Then t = Mid("ABCFA", InStr("ABCF", LED_Type) + 1, 1)
+        If t = "A" Or LED_Type = "A" Then A12_Ture_Flase(t <> "A")
+        LED_Type = t
+        WriteINI("System", "LED_Type", t, SySpath)
+        led_pag.Enabled = (LED_Type = "F") : TPage1.Enabled = led_pag.Enabled : TPage2.Enabled = led_pag.Enabled
+        If LED_Type <> "F" Then led_pag.SelectedIndex = 0
+        SysText_ini()
+        Program_ini()
+    End Sub
+
+    Private Sub AboutTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTool.Click
+        MessageBox.Show(Me, Me.Text, AboutTool.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The program is kept in DataFile for the next start, and the ports are let go.
+    ''' </summary>
+    Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        IO.File.WriteAllText(DataFile, RTF1.Text)
+        If SerialPort1.IsOpen Then SerialPort1.Close()
+        If ComSP1.IsOpen Then ComSP1.Close()
+    End Sub
 
 End Class

@@ -340,6 +340,7 @@ A:
         If LED_Type = "" Then LED_Type = Trim(Mid(Type1.Text, InStr(Type1.Text, ":") + 1, 1))
         LED_X = 32 + 16 * Val(GetINI("System", "LED_X", "", SystemIniFili))
         LED_Y = 8 * (Val(GetINI("System", "LED_Y", "", SystemIniFili)) + 1)
+        If LED_Type = "A" Then A12_Ture_Flase(False)
         SysText_ini()
         Window_Show()
         Font_Str = (From f In System.Drawing.FontFamily.Families Select f.Name).ToArray()

@@ -205,7 +205,7 @@ Partial Module Module1
         ' Only the exact spelling "Espanol" in LanguageFile selects the Spanish captions.
         If InStr(LanguageFile, "Espanol") Then
             MainForm.Type1.Text = " Tipo:" & LED_Type  'type:
-            MainForm.Text = "Mini Pantalla LED" & BanBengV 'MiniLED Display
+            MainForm.Text = "Mini Pantalla LED " & BanBengV 'MiniLED Display
             MainForm.led_pag.Items.Add("1Pág")
             For Download_No = 2 To 9
                 ' The middle entries are added as numbers, not strings, so the list holds mixed
@@ -215,7 +215,7 @@ Partial Module Module1
             MainForm.led_pag.Items.Add("10Pág")
         Else
             MainForm.Type1.Text = " Type:" & LED_Type  'type:
-            MainForm.Text = "MiniLED Display" & BanBengV 'MiniLED Display
+            MainForm.Text = "MiniLED Display " & BanBengV 'MiniLED Display
             MainForm.led_pag.Items.Add("1Page")
             For Download_No = 2 To 9
                 MainForm.led_pag.Items.Add(Download_No)
