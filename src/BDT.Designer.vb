@@ -44,8 +44,8 @@ Partial Class BDT
         Me.StS1 = New System.Windows.Forms.StatusStrip
         Me.ZktextTool = New System.Windows.Forms.ToolStripStatusLabel
         Me.Button1 = New System.Windows.Forms.Button
-        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
-        Me.SerialPort2 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort1 = New SerialPortEx(Me.components)
+        Me.SerialPort2 = New SerialPortEx(Me.components)
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.GB4.SuspendLayout()
         CType(Me.TBar1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -347,8 +347,8 @@ Partial Class BDT
     Friend WithEvents StS1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ZktextTool As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
-    Friend WithEvents SerialPort2 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort1 As SerialPortEx
+    Friend WithEvents SerialPort2 As SerialPortEx
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents D02 As System.Windows.Forms.DateTimePicker
     Friend WithEvents D01 As System.Windows.Forms.DateTimePicker

@@ -10,7 +10,7 @@ Public Class BDT
         SerialPort1.Read(mRecvByte, 0, iCount)
         ' The UI-thread handler reads the shared mRecvByte when it runs, not when this read
         ' happened. SerialPort2's handler fills the same array.
-        Me.BeginInvoke(New EventHandler(AddressOf ONMLoadB), SerialPort1.BytesToRead)
+        Me.BeginInvoke(New EventHandler(AddressOf ONMLoadB), Me, EventArgs.Empty)
     End Sub
 
     Dim mRecvByte() As Byte
@@ -103,7 +103,7 @@ Public Class BDT
         iCount = SerialPort2.BytesToRead
         ReDim mRecvByte(iCount - 1)
         SerialPort2.Read(mRecvByte, 0, iCount)
-        Me.BeginInvoke(New EventHandler(AddressOf ONMLoadB2), SerialPort2.BytesToRead)
+        Me.BeginInvoke(New EventHandler(AddressOf ONMLoadB2), Me, EventArgs.Empty)
     End Sub
     Public Sub ONMLoadB2(ByVal sender As Object, ByVal e As System.EventArgs)
         strData = ""
@@ -291,11 +291,11 @@ Public Class BDT
             Dim Username As String
             Username = FindCOM.ListBox1.Items(0)
 
-            ' The port name is taken from the last "COM" up to the first "(", so it must come
-            ' before the "(". For example, "COM3(x)" gives j = 1, k = 5 and "COM3". Only the first
-            ' list entry is used. If there is no "(", the length is negative and Mid raises, which
+            ' The port name is taken from after the first "-" up to the first "(". For example,
+            ' "F16320S-COM3(V1.0)" gives "COM3" and "F16320S-/dev/ttyUSB0(V1.0)" gives
+            ' "/dev/ttyUSB0". Only the first list entry is used. If there is no "(", the length is negative and Mid raises, which
             ' goes to ErrorExit.
-            j = InStrRev(Username, "COM")
+            j = InStr(Username, "-") + 1
             k = InStr(Username, "(")
             COMNAME = Mid(Username, j, k - j)
 
@@ -398,7 +398,7 @@ ErrorExit:
             Dim j, k As Int16
             Dim Username As String
             Username = FindCOM.ListBox1.Items(0)
-            j = InStrRev(Username, "COM")
+            j = InStr(Username, "-") + 1
             k = InStr(Username, "(")
             ZktextTool.Text = GetINI("COMtext", "COM_Text1", "", LanguageFile)
             SerialPort1.PortName = Mid(Username, j, k - j)
@@ -441,7 +441,7 @@ ErrorExit:
             Dim Username As String
             Username = FindCOM.ListBox1.Items(0)
 
-            j = InStrRev(Username, "COM")
+            j = InStr(Username, "-") + 1
             k = InStr(Username, "(")
             COMNAME = Mid(Username, j, k - j)
 

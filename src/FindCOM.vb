@@ -135,8 +135,8 @@ Public Class FindCOM
         ' gives Mid a negative length, which throws.
         If Strs <> "" Then                                      '字符串分割
             index_X = InStr(Strs, "-")
-            ' The last "COM" is taken, so an earlier "COM" in the item does not shift the port.
-            index_Y = InStrRev(Strs, "COM")
+            ' The port runs from after the first "-", so a Windows "COM3" and a "/dev/tty..." both read.
+            index_Y = InStr(Strs, "-") + 1
             Index_sss = InStr(Strs, "(")
             Me.Te1.Text = Mid(Strs, 1, index_X - 1)             '取屏 类型
             Me.Te6.Text = Mid(Strs, index_Y, (Index_sss - index_Y))             '端口号
@@ -194,7 +194,7 @@ Public Class FindCOM
         Dim Index_LED, Index_Y As Short
         Dim s2, Strs As String
         Strs = item
-        Index_Y = InStrRev(Strs, "COM")
+        Index_Y = InStr(Strs, "-") + 1
         Index_LED = InStr(Strs, "(")
         s2 = Mid(Strs, Index_Y, Index_LED - Index_Y)
         Com_Nuber = s2
@@ -215,7 +215,7 @@ Public Class FindCOM
         Dim Index_LED, Index_Y As Short
         Dim s2, Strs As String
         Strs = item
-        Index_Y = InStrRev(Strs, "COM")
+        Index_Y = InStr(Strs, "-") + 1
         Index_LED = InStr(Strs, "(")
         s2 = Mid(Strs, Index_Y, Index_LED - Index_Y)
         Com_Nuber = s2

@@ -57,10 +57,10 @@ Partial Class LEDSysForm
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.text1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort1 = New SerialPortEx(Me.components)
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
-        Me.SerialPort2 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort2 = New SerialPortEx(Me.components)
         Me.GB1.SuspendLayout()
         Me.GB2.SuspendLayout()
         Me.GB6.SuspendLayout()
@@ -523,9 +523,9 @@ Partial Class LEDSysForm
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents text1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort1 As SerialPortEx
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
-    Friend WithEvents SerialPort2 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort2 As SerialPortEx
 End Class

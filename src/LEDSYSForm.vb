@@ -15,14 +15,14 @@ Public Class LEDSysForm
         SerialPort1.Read(mRecvByte, 0, size)
         ' DataReceived runs off the UI thread, so decoding is marshalled to the form. mRecvByte is
         ' shared by both ports and is overwritten by the next batch.
-        BeginInvoke(New EventHandler(AddressOf ONMLoadA), New Object() {SerialPort1.BytesToRead})
+        BeginInvoke(New EventHandler(AddressOf ONMLoadA), Me, EventArgs.Empty)
     End Sub
     Private Sub SerialPort2_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort2.DataReceived
         Dim size As Integer
         size = CInt(SerialPort2.BytesToRead)
         ReDim mRecvByte(size - 1)
         SerialPort2.Read(mRecvByte, 0, size)
-        BeginInvoke(New EventHandler(AddressOf ONMLoadA), New Object() {SerialPort2.BytesToRead})
+        BeginInvoke(New EventHandler(AddressOf ONMLoadA), Me, EventArgs.Empty)
     End Sub
 
     Sub ONMLoadA(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -127,9 +127,9 @@ Public Class LEDSysForm
             Dim dl1, dl2 As Short
             Dim Comstr As String = FindCOM.ListBox1.Items(0)
             Dim ycom As String
-            ' This takes the text from the last "COM" up to the first "(". For example, "COM5(x)"
-            ' gives "COM5". If "(" comes earlier, Mid fails and the error handler runs.
-            dl1 = InStrRev(Comstr, "COM")
+            ' This takes the text from after the first "-" up to the first "(". For example,
+            ' "F16320S-COM5(x)" gives "COM5". If "(" comes earlier, Mid fails and the error handler runs.
+            dl1 = InStr(Comstr, "-") + 1
             dl2 = InStr(Comstr, "(")
             ycom = Mid(Comstr, dl1, dl2 - dl1)
             text1.Text = GetINI("COMtext", "COM_Text16", "", LanguageFile)
@@ -141,7 +141,7 @@ Public Class LEDSysForm
                 SerialPort1.Open()
             End If
             Hexsj = "7EFB000000FB7E"
-            fsong()
+            fsong(SerialPort1, Hexsj)
         Else
             text1.Text = GetINI("COMtext", "COM_Text9", "", LanguageFile)
             Button3.Enabled = True
@@ -173,7 +173,7 @@ a:
             Comp()
             If Compt = False Then
                 Hexsj = "1EDC000099"
-                fsong()
+                fsong(SerialPort1, Hexsj)
             End If
         End If
         ComCom = ComCom + 1
@@ -193,7 +193,10 @@ a:
 aa:
         Compt = True
     End Sub
-    Private Sub fsong()
+    ''' <summary>
+    ''' Writes Hexsj as bytes to the port; MainForm's fsong uses it too.
+    ''' </summary>
+    Friend Shared Sub fsong(ByVal SerialPort1 As IO.Ports.SerialPort, ByVal Hexsj As String)
         Dim a As Integer
         Dim mybyte As Byte()
         ' Hexsj must hold an even number of hex digits. For example, "7EFB" gives {&H7E, &HFB}.
@@ -351,7 +354,7 @@ aa:
         If LED_COM_Ture_Ci Then
             Dim dl1, dl2 As Short
             Dim Comstr As String = FindCOM.ListBox1.Items(0)
-            dl1 = InStrRev(Comstr, "COM")
+            dl1 = InStr(Comstr, "-") + 1
             dl2 = InStr(Comstr, "(")
             ycom = Mid(Comstr, dl1, dl2 - dl1)
             text1.Text = GetINI("COMtext", "COM_Text16", "", LanguageFile)

@@ -30,7 +30,7 @@ Partial Class MainForm
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SendledTool2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StS1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort1 As SerialPortEx
     Friend WithEvents Jindu1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ZktextTool As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Ac_f As System.Windows.Forms.ImageList

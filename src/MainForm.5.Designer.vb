@@ -21,7 +21,7 @@ Partial Class MainForm
     Friend WithEvents THTool As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DelTool As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ActPil1 As System.Windows.Forms.PictureBox
-    Friend WithEvents ComSP1 As System.IO.Ports.SerialPort
+    Friend WithEvents ComSP1 As SerialPortEx
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents LTOOLS0 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BDTTool1 As System.Windows.Forms.ToolStripMenuItem

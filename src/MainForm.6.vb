@@ -179,9 +179,9 @@ A:
                     LED_Gif_Action = True
                 End If
 
-                Bi = InStrRev(strCom1, "COM")
+                Bi = InStr(strCom1, "-") + 1
                 StrPort_Str = InStr(strCom1, "(")
-                ' The port name runs from the last "COM" up to the first "(".
+                ' The port name runs from after the first "-" up to the first "(".
                 Com_Nuber = Mid(strCom1, Bi, StrPort_Str - Bi)
 
                 ComTool1.Image = SysI.Images(0)
@@ -199,7 +199,7 @@ A:
                 ' it. Otherwise the user picks from FindCOM.
                 If FindCom_OK(Find_Com_ID_data) = True Then
                     strCom1 = Find_Com_ID_data
-                    Bi = InStrRev(strCom1, "COM")
+                    Bi = InStr(strCom1, "-") + 1
                     StrPort_Str = InStr(strCom1, "(")
                     Com_Nuber = Mid(strCom1, Bi, StrPort_Str - Bi)
                     Module1.Com_Nuber = Com_Nuber
@@ -584,5 +584,58 @@ aaa:
     End Function
 
     Private Sub fsong()
+        LEDSysForm.fsong(SerialPort1, Hexsj)
+    End Sub
+
+    ''' <summary>
+    ''' The probe's reply (LED_Find_Com), 8 bytes: CC, type letter, 00, width (2 bytes), height, colour
+    ''' (low nibble 0 = single), version. It becomes a FindCOM item such as "F16320S-COM3(V1.0)".
+    ''' </summary>
+    Private Sub ComSP1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles ComSP1.DataReceived
+        Dim b(ComSP1.BytesToRead - 1) As Byte
+        ComSP1.Read(b, 0, b.Length)
+        strDataS = strDataS & BitConverter.ToString(b).Replace("-", "")
+        If strDataS.Length = 16 Then Me.BeginInvoke(New EventHandler(AddressOf ComSP1_Found), Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub ComSP1_Found(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Mid(strDataS, 1, 2) <> "CC" Then Exit Sub
+        FindCOM.ListBox1.Items.Add(Chr(HexToDec(Mid(strDataS, 3, 2))) & Format(HexToDec(Mid(strDataS, 11, 2)), "00") & HexToDec(Mid(strDataS, 7, 4)) _
+            & IIf(Mid(strDataS, 14, 1) = "0", "S", "D") & "-" & ComSP1.PortName & "(V" & Mid(strDataS, 15, 1) & "." & Mid(strDataS, 16, 1) & ")")
+        LED_COM_Ture_Ci += 1
+    End Sub
+
+    ''' <summary>The sign's answer to a frame on SerialPort1: CC taken, EE refused.</summary>
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+        Dim b(SerialPort1.BytesToRead - 1) As Byte
+        SerialPort1.Read(b, 0, b.Length)
+        strData = BitConverter.ToString(b)
+        Me.BeginInvoke(New EventHandler(AddressOf SerialPort1_Reply), Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub SerialPort1_Reply(ByVal sender As Object, ByVal e As System.EventArgs)
+        If strData <> "CC" And strData <> "EE" Then Exit Sub
+        Link_End(strData = "CC")
+    End Sub
+
+    ''' <summary>No answer within Timer4's 3 seconds.</summary>
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        Link_End(False)
+    End Sub
+
+    ''' <summary>Ends a clock or program send: closes the port, reports and enables the window again.</summary>
+    Private Sub Link_End(ByVal ok As Boolean)
+        Timer4.Enabled = False
+        If SerialPort1.IsOpen Then SerialPort1.Close()
+        If SendData_DF_Turn = True Then
+            FindCOM.ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+        Else
+            ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+        End If
+        SendLEDTool.Enabled = True
+        SendledTool2.Enabled = True
+        JiaoShiLED2.Enabled = True
+        JiaoshiLED.Enabled = True
+        If SendData_DF_Turn = False Then Me.Enabled = True
     End Sub
 End Class

@@ -72,7 +72,7 @@ Partial Class MainForm
         Me.ComTool1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.ZktextTool = New System.Windows.Forms.ToolStripStatusLabel
         Me.Jindu1 = New System.Windows.Forms.ToolStripProgressBar
-        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort1 = New SerialPortEx(Me.components)
         Me.Ac_f = New System.Windows.Forms.ImageList(Me.components)
         Me.Ac_f1 = New System.Windows.Forms.ImageList(Me.components)
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel
@@ -228,7 +228,7 @@ Partial Class MainForm
         Me.SysS = New System.Windows.Forms.ImageList(Me.components)
         Me.SysT = New System.Windows.Forms.ImageList(Me.components)
         Me.SysF = New System.Windows.Forms.ImageList(Me.components)
-        Me.ComSP1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.ComSP1 = New SerialPortEx(Me.components)
         Me.Timer4 = New System.Windows.Forms.Timer(Me.components)
         Me.ActPil1 = New System.Windows.Forms.PictureBox
         Me.SendRTF = New System.Windows.Forms.RichTextBox
@@ -746,6 +746,7 @@ Partial Class MainForm
         '
         'SerialPort1
         '
+        Me.SerialPort1.BaudRate = 115200
         '
         'Ac_f
         '
@@ -2546,6 +2547,7 @@ Partial Class MainForm
         '
         'ComSP1
         '
+        Me.ComSP1.BaudRate = 115200
         '
         'Timer4
         '

@@ -336,7 +336,7 @@ COM_Ture_O:
 
     ''' <summary>
     ''' Example reply "ABC64Z-COM3(9)": type is all before the first "-" ("ABC64Z"), port runs from
-    ''' the last "COM" to "(" ("COM3"), LED_X is the text from the 4th character up to two before
+    ''' after the first "-" to "(" ("COM3"), LED_X is the text from the 4th character up to two before
     ''' "-" (64), and "9" from inside the parentheses is returned.
     ''' </summary>
     Public Function FindCom_data(ByVal comstr As String) As String
@@ -349,7 +349,7 @@ COM_Ture_O:
         ' missing "-", "(" or ")" gives Mid a negative length. None of these errors is caught
         ' here.
         C_i = InStr(comstr, "-")
-        Yt = InStrRev(comstr, "COM") '已经获得了返回的参数
+        Yt = InStr(comstr, "-") + 1 '已经获得了返回的参数
         Yc = InStr(comstr, "(")
         MainForm.ComTool1.Image = MainForm.SysI.Images.Item(0)
         MainForm.ComTool1.Text = Mid(comstr, Yt, Yc - Yt)

@@ -35,7 +35,7 @@ Partial Class OFF_ON
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button2 = New System.Windows.Forms.Button
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.SerialPort2 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort2 = New SerialPortEx(Me.components)
         Me.StS1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
@@ -195,5 +195,5 @@ Partial Class OFF_ON
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    Friend WithEvents SerialPort2 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort2 As SerialPortEx
 End Class

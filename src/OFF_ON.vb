@@ -23,7 +23,7 @@ Public Class OFF_ON
         ' CN is the expected reply length in hex characters: 4 (two bytes) after a readback, 2
         ' (one byte) after a set. The UI is only touched through BeginInvoke.
         If strData.Length = CN Then
-            BeginInvoke(New EventHandler(AddressOf ONMLoadB1), SerialPort2.BytesToRead)
+            BeginInvoke(New EventHandler(AddressOf ONMLoadB1), Me, EventArgs.Empty)
         End If
     End Sub
 
@@ -163,7 +163,7 @@ Public Class OFF_ON
             ' The first found entry must hold the name followed by "(", e.g. "COM5(...)" gives
             ' "COM5".
             Dim cString As String = FindCOM.ListBox1.Items(0)
-            Scom = InStrRev(cString, "COM")
+            Scom = InStr(cString, "-") + 1
             ECom = InStr(cString, "(")
             CO = Mid(cString, Scom, ECom - Scom)
             strData = ""
@@ -223,7 +223,7 @@ Err:
         LED_COM_GDT_Ture = True
         If LED_COM_Ture_Ci <> 0 Then
             Dim cString As String = FindCOM.ListBox1.Items(0)
-            Scom = InStrRev(cString, "COM")
+            Scom = InStr(cString, "-") + 1
             ECom = InStr(cString, "(")
             CO = Mid(cString, Scom, ECom - Scom)
             strData = ""
