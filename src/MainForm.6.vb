@@ -307,6 +307,16 @@ A:
 
     End Sub
 
+    Private Sub BDTTool1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BDTTool1.Click
+        Support.ShowForm(BDT, 0, Me)
+        Me.Enabled = False
+    End Sub
+
+    Private Sub OFF_ON1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OFF_ON1.Click, KJDH1.Click
+        Support.ShowForm(OFF_ON, 0, Me)
+        Me.Enabled = False
+    End Sub
+
     Private Sub Sys_LED1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_LED1.Click
         Support.ShowForm(SysForm, 0, Me)
         SysForm.Show()
