@@ -1,4 +1,4 @@
-Imports System.Drawing.Imaging
+﻿Imports System.Drawing.Imaging
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -377,18 +377,129 @@ Partial Public Class MainForm
 
 
     Public Function HEX_4W(ByVal n As Integer) As String
-        Return ""
+        ' Four bytes, e.g. 200 gives "000000C8", so a header entry is 20 bytes like its FF filler.
+        Return Hex(n).PadLeft(8, "0"c)
     End Function
 
+    ' 文本转屏: the renderers below draw the text into Txt_Strip (LED_Y + 2 rows) and note in
+    ' Txt_Ends where each glyph ends; Txt_Frames cuts that into screens for an encoder.
+    Private Txt_Strip As Bitmap, Txt_Ends As New List(Of Integer)
+
     Public Sub TXT_ZY_PIC(ByVal rtf As String)
+        Txt_RTF(rtf)
+        Txt_HID(Txt_Frames(True, 0))
     End Sub
 
     Public Sub TEXT_PIC(ByVal rtf As String)
+        Txt_RTF(rtf)
+        Txt_HID(Txt_Frames(False, LED_JM_DQ))
     End Sub
 
     Public Sub TXT_ZY_PIC1_ZK(ByVal text As String)
+        Txt_ZK(text)
+        Txt_HID(Txt_Frames(True, 0))
     End Sub
 
     Public Sub TXT_PIC1_HID(ByVal text As String, ByVal align As Integer)
+        Txt_ZK(text)
+        Txt_HID(Txt_Frames(False, align))
+    End Sub
+
+    ' Rich text as Pic_Text previews it: each character in its font (size + 3 px) and colour from
+    ' row LED_Ypian + 1, icons "&nnn&" 16 wide; with LED_DaoLi wide characters, digits and "V"
+    ' are turned 270 degrees.
+    Public Sub Txt_RTF(ByVal rtf As String)
+        PilText.Rtf = rtf
+        Txt_Strip = New Bitmap(PilText.TextLength * 48 + 1, LED_Y + 2)
+        Txt_Ends.Clear()
+        Dim g As Graphics = Graphics.FromImage(Txt_Strip), x As Integer = 0, i As Integer = 0
+        g.Clear(Color.Black)
+        Do While i < PilText.TextLength
+            PilText.Select(i, 1)
+            Dim c As String = PilText.SelectedText, col As Color = PilText.SelectionColor, y As Integer = LED_Ypian + 1
+            Dim f As New Font(PilText.SelectionFont.Name, PilText.SelectionFont.Size + 3, PilText.SelectionFont.Style, GraphicsUnit.Pixel)
+            If col = Color.White Then col = Color.Yellow
+            If c = "&" And InStr(Mid(PilText.Text, i + 2, 4), "&") = 4 Then
+                Dim n As Integer = Val(Mid(PilText.Text, i + 2, 3))
+                g.DrawImage(If(col = Color.Red, Ac_f.Images(n), Picflash(col, n, False)), x, 0)
+                x += 16
+                i += 4
+            Else
+                Dim w As Integer = TextRenderer.MeasureText(g, "D" & c, f).Width - TextRenderer.MeasureText(g, "D", f).Width
+                Dim b As New Bitmap(18, 18)
+                If col = Color.Red Or col = Color.Lime Or col = Color.Yellow Then
+                    If InStr("yjgpq", c) > 0 Then y = -1
+                    TextRenderer.DrawText(Graphics.FromImage(b), c, f, New Point(-2, 0), col)
+                Else
+                    b = TxeBit1(w, f, c, col)
+                End If
+                If LED_DaoLi And (Asc(c) < 0 Or InStr("0123456789V", c) > 0) Then
+                    b.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                    If Asc(c) > 0 Then w += 8
+                End If
+                g.DrawImage(b, x, y)
+                x += w
+            End If
+            Txt_Ends.Add(x)
+            i += 1
+        Loop
+        g.Dispose()
+    End Sub
+
+    ' Text in the sign's dot-matrix font (TXT_ZK_BMP): a character is 8 columns, a wide character
+    ' or "~" symbol 11, "~B" 1.
+    Public Sub Txt_ZK(ByVal text As String)
+        Txt_Strip = TXT_ZK_BMP(text, text.Length * 12 + 1, LED_Y + 2, 0, 0)
+        Txt_Ends.Clear()
+        Dim x As Integer = 0, i As Integer = 1
+        Do While i <= text.Length
+            Dim c As Integer = If(i < text.Length And Mid(text, i, 1) = "~", Asc(Mid(text, i + 1, 1)), 0)
+            If c > 48 And c < 77 Then
+                x += If(c = 66, 1, 11)
+                i += 1
+            Else
+                x += If(Asc(Mid(text, i, 1)) < 0, 11, 8)
+            End If
+            Txt_Ends.Add(x)
+            i += 1
+        Loop
+    End Sub
+
+    ' Screens of LED_X + 2 by LED_Y + 2: for a scroll the strip cut every LED_X columns, otherwise
+    ' as many whole glyphs as fit in LED_X, placed by align (0 left, 1 centre, 2 right).
+    Public Function Txt_Frames(ByVal scroll As Boolean, ByVal align As Integer) As List(Of Bitmap)
+        Dim frames As New List(Of Bitmap), x0 As Integer = 0, x1 As Integer = 0
+        For Each e As Integer In Txt_Ends
+            If scroll Then
+                Do While e - x0 > LED_X
+                    frames.Add(Txt_Cut(x0, x0 + LED_X, 0))
+                    x0 += LED_X
+                Loop
+            ElseIf e - x0 > LED_X And x1 > x0 Then
+                frames.Add(Txt_Cut(x0, x1, align))
+                x0 = x1
+            End If
+            x1 = e
+        Next
+        If x1 > x0 Or frames.Count = 0 Then frames.Add(Txt_Cut(x0, x1, align))
+        Return frames
+    End Function
+
+    Private Function Txt_Cut(ByVal x0 As Integer, ByVal x1 As Integer, ByVal align As Integer) As Bitmap
+        Dim f As New Bitmap(LED_X + 2, LED_Y + 2), w As Integer = x1 - x0
+        Dim g As Graphics = Graphics.FromImage(f)
+        g.Clear(Color.Black)
+        g.DrawImage(Txt_Strip, New Rectangle(Math.Max(LED_X - w, 0) * align \ 2, 0, w, LED_Y + 2), New Rectangle(x0, 0, w, LED_Y + 2), GraphicsUnit.Pixel)
+        g.Dispose()
+        Return f
+    End Function
+
+    ' Encodes each screen for the USB sign into Seng_Datas; PingShu is their count.
+    Private Sub Txt_HID(ByVal frames As List(Of Bitmap))
+        Seng_Datas = ""
+        For Each f As Bitmap In frames
+            TDW_Data_HID(f)
+        Next
+        PingShu = frames.Count
     End Sub
 End Class

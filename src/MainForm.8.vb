@@ -583,7 +583,25 @@ Errorzxz:
     End Function
 
 
+    ' Writes hex as one output report to the sign's HID device and puts its 64-byte input report into
+    ' HID_HM_Str as 128 hex characters; HID_HM_Str stays as it was when there is no device or reply.
     Public Sub ReadAndWriteToDevice(ByVal hex As String)
+        myDevicePathName = MyDeviceManagement.FindDevice()
+        myDeviceDetected = myDevicePathName <> ""
+        If myDeviceDetected = False Then Exit Sub
+        hidHandle = MyHid.OpenDevice(myDevicePathName)
+        If hidHandle.IsInvalid Then Exit Sub
+        readHandle = hidHandle
+        writeHandle = hidHandle
+        Dim report(63) As Byte
+        For i As Integer = 0 To Math.Min(hex.Length \ 2, 64) - 1
+            report(i) = Convert.ToByte(Mid(hex, i * 2 + 1, 2), 16)
+        Next
+        If MyHid.SendOutputReport(writeHandle, report) Then
+            Dim reply As Byte() = MyHid.GetInputReport(readHandle, 1000)
+            If reply IsNot Nothing Then HID_HM_Str = BitConverter.ToString(reply).Replace("-", "")
+        End If
+        MyHid.CloseDevice(hidHandle)
     End Sub
 
     Public Sub Fa_LEDclear()

@@ -252,8 +252,8 @@ OCERR:
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
-                    ' The dotted line from H,L to H+1,L+1 lights the cell at column H, row L.
-                    gr.DrawLine(Pen11, H, L, H + 1, L + 1)
+                    ' Lights the cell at column H, row L (a dotted DrawLine stays blank under libgdiplus).
+                    bmp.SetPixel(H, L, Pen11.Color)
                 End If
             Next
         Next
@@ -311,7 +311,7 @@ QQS:
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
-                    gr.DrawLine(Pen11, L, H, L + 1, H + 1)
+                    bmp.SetPixel(L, H, Pen11.Color)
                 End If
             Next
         Next
