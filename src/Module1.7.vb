@@ -177,7 +177,6 @@ L99:
         Dim Bt1 As Byte
         Dim strdat_i, DCar, ir As String
         Dim P1 As Color
-        Dim led_x As Integer
         Dim Dat_HexIndex As String = ""
         Dim Dat_Hex_i, x, y, z As Integer
         Dim pl As Integer
