@@ -278,8 +278,7 @@ Partial Public Class MainForm
                     HEX_Str = HEX_Str + "000000" + HEX_4W(Send_long)
                     DataSendLED = DataSendLED + HEX_Str
                     HEX_Str = ""
-                    ' With nothing in Flashdata, one zero byte per frame is written; text types
-                    ' have PingShu 0, so nothing is added.
+                    ' With nothing in Flashdata, one zero byte per frame is written.
                     If Flashdata = "" Then
                         For i = 1 To PingShu
                             Flashdata = Flashdata + "00"
