@@ -6,10 +6,10 @@ Partial Module Module1
     Function FONT_Find(ByVal ZKstr As String) As String
         On Error GoTo OCERR
         Font_CoBx.Text = ZKstr  '设置要查找的字体名称
-        ' An empty read-back means the name was not taken, so the fallback is Arial and then the
-        ' first entry, as on any error.
+        ' An empty read-back means the name was not taken, so the fallback is Arial (the font
+        ' standing in for it where Arial is not installed) and then the first entry, as on any error.
         If Font_CoBx.Text = "" Then
-            Font_CoBx.Text = "Arial"
+            Font_CoBx.Text = New Font("Arial", 9).Name
             If Font_CoBx.Text = "" Then
                 Font_CoBx.SelectedIndex = 0
             End If
@@ -39,7 +39,7 @@ OCERR:
             ' three characters.
             MainForm.RTF1.SelectionStart = AX + 7 - 1
             MainForm.RTF1.SelectionLength = BX - AX - 7
-            DataRTF_Data = MainForm.RTF1.SelectedText
+            DataRTF_Data = Mid(MainForm.RTF1.Text, AX + 7, BX - AX - 7)
 
         End If
     End Function
@@ -252,8 +252,8 @@ OCERR:
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
-                    ' The dotted line from H,L to H+1,L+1 lights the cell at column H, row L.
-                    gr.DrawLine(Pen11, H, L, H + 1, L + 1)
+                    ' Lights the cell at column H, row L (a dotted DrawLine stays blank under libgdiplus).
+                    bmp.SetPixel(H, L, Pen11.Color)
                 End If
             Next
         Next
@@ -311,7 +311,7 @@ QQS:
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
-                    gr.DrawLine(Pen11, L, H, L + 1, H + 1)
+                    bmp.SetPixel(L, H, Pen11.Color)
                 End If
             Next
         Next
