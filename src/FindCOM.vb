@@ -17,6 +17,7 @@ Public Class FindCOM
         MainForm.Enabled = True                '允许编辑画面数据
         Me.CheckBox1.Enabled = True
         If Com_Text_XS = True Then Com_Text_XS = False
+        SendData_DF_Turn = False
         MainForm.PictureBox1.Focus()
 
     End Sub

@@ -216,6 +216,7 @@ A:
 
                     Support.ShowForm(FindCOM, 0, Me)
                     SendData_DF_Turn = True '发送自定义文本
+                    SendData_DF_Ci = 0
                     Me.Enabled = False
 
                     FindCOM.ListBox1.SelectionMode = SelectionMode.MultiExtended
@@ -623,14 +624,44 @@ aaa:
         Me.BeginInvoke(New EventHandler(AddressOf SerialPort1_Reply), Me, EventArgs.Empty)
     End Sub
 
+    ''' <summary>
+    ''' A program send (Data_Send) goes on after each CC with the next 256-byte block of the row
+    ''' Usa_Cii, or CD for an empty row, until every row is sent; a clock frame ends at its answer.
+    ''' </summary>
     Private Sub SerialPort1_Reply(ByVal sender As Object, ByVal e As System.EventArgs)
         If strData <> "CC" And strData <> "EE" Then Exit Sub
+        If strData = "CC" And LED_Com_Str_Type <> "jiaoshi" Then
+            Timer4.Enabled = False
+            Gund += 1
+            Jindu1.Value = Gund
+            If SendData_DF_Turn = True Then FindCOM.Jindu1.Value = Gund
+            Usa_JS += 1
+            If Usa_JS >= Usa_Ci(Usa_Cii) Then Usa_Cii += 1 : Usa_JS = 0
+            If Usa_Cii < IIf(LED_Type = "F", LED_B_C_F_long, 10) Then
+                If Hexdata(Usa_Cii) = "" Then
+                    Hexsj = "7ECD000000CD7E"
+                Else
+                    Dim DFG As String = "DD0000" & Usa_Zy(Mid(Hexdata(Usa_Cii), Usa_JS * 512 + 1, 512))
+                    Hexsj = "7E" & DFG & JYda(DFG) & "7E"
+                End If
+                fsong()
+                Timer4.Enabled = True
+                Exit Sub
+            End If
+            Jindu1.Value = Jindu1.Maximum
+            If SendData_DF_Turn = True Then FindCOM.Jindu1.Value = Jindu1.Maximum
+        End If
         Link_End(strData = "CC")
     End Sub
 
-    ''' <summary>No answer within Timer4's 3 seconds.</summary>
+    ''' <summary>No answer within Timer4's 3 seconds: a program frame is sent again while Eixt lasts.</summary>
     Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
-        Link_End(False)
+        If LED_Com_Str_Type <> "jiaoshi" And Eixt > 0 Then
+            Eixt -= 1
+            fsong()
+        Else
+            Link_End(False)
+        End If
     End Sub
 
     ''' <summary>Ends a clock or program send: closes the port, reports and enables the window again.</summary>
@@ -642,10 +673,40 @@ aaa:
         Else
             ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
         End If
+        Jindu1.Visible = False
+        ' FindCOM's button goes on with the next sign it listed.
+        SendData_DF_Ci += 1
+        If SendData_DF_Turn = True And SendData_END_Turn(SendData_DF_Ci) <> "" Then
+            If LED_Com_Str_Type = "jiaoshi" Then FindCOM.JiaoShiData_DF(SendData_END_Turn(SendData_DF_Ci)) Else FindCOM.SendData_DF(SendData_END_Turn(SendData_DF_Ci))
+            Exit Sub
+        End If
+        SendData_DF_Ci = 0
         SendLEDTool.Enabled = True
         SendledTool2.Enabled = True
         JiaoShiLED2.Enabled = True
         JiaoshiLED.Enabled = True
         If SendData_DF_Turn = False Then Me.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Find LED lists the signs on FindCOM, whose button sends the program to the chosen ones;
+    ''' USB-COM shows them to pick one as the port (Com_Text_XS).
+    ''' </summary>
+    Private Sub FindLEDTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindLEDTool.Click, USBCOMToolStripMenuItem.Click
+        Com_Text_XS = sender Is USBCOMToolStripMenuItem
+        ZktextTool.Text = GetINI("COMtext", "COM_Text6", "", LanguageFile)
+        Me.Enabled = False
+        LED_Find_Com()
+        LED_Com_Str_Type = ""
+        If LED_COM_Ture_Ci = 0 Then
+            ZktextTool.Text = GetINI("COMtext", "COM_Text9", "", LanguageFile)
+            Com_Text_XS = False
+            Me.Enabled = True
+            Exit Sub
+        End If
+        SendData_DF_Ci = 0
+        Support.ShowForm(FindCOM, 0, Me)
+        SendData_DF_Turn = True
+        FindCOM.ListBox1.SelectedIndex = 0
     End Sub
 End Class

@@ -604,16 +604,47 @@ Errorzxz:
         MyHid.CloseDevice(hidHandle)
     End Sub
 
+    ' The serial send's text rows: drawn and cut into screens as for the USB sign (Txt_Frames,
+    ' Txt_HID in MainForm.7.vb), the screens' data in Seng_Datas and their count in PingShu.
     Public Sub Fa_LEDclear()
+        Seng_Datas = ""
     End Sub
 
     Public Function Fa_LEDSave() As String
-        Return ""
+        Return Seng_Datas
     End Function
 
     Public Sub TXT_ZY_PIC1(ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal point As Point)
+        Txt_Font(text, font, color, point)
+        Txt_HID(Txt_Frames(True, 0))
     End Sub
 
     Public Sub TXT_PIC1(ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal point As Point, ByVal align As Integer)
+        Txt_Font(text, font, color, point)
+        Txt_HID(Txt_Frames(False, align))
+    End Sub
+
+    ' Text in one font and colour from point, as Pil_TXT_BMP draws it: "~1" to "~L" are the 11-wide
+    ' symbols of TXTForm.BMPIma1, "~B" a 1-pixel gap.
+    Private Sub Txt_Font(ByVal text As String, ByVal font As Font, ByVal color As Color, ByVal point As Point)
+        Txt_Strip = New Bitmap(text.Length * 48 + 1, LED_Y + 2)
+        Txt_Ends.Clear()
+        Dim g As Graphics = Graphics.FromImage(Txt_Strip), x As Integer = point.X, i As Integer = 1
+        g.Clear(Color.Black)
+        Dim d As Integer = TextRenderer.MeasureText(g, "D", font).Width
+        Do While i <= text.Length
+            Dim c As String = Mid(text, i, 1), k As Integer = If(c = "~" And i < text.Length, Asc(Mid(text, i + 1, 1)), 0)
+            If k > 48 And k < 77 Then
+                If k <> 66 Then g.DrawImage(TXTForm.BMPIma1.Images(k - 49), x, 3)
+                x += If(k = 66, 1, 11)
+                i += 1
+            Else
+                TextRenderer.DrawText(g, c, font, New Point(x, point.Y), color)
+                x += TextRenderer.MeasureText(g, "D" & c, font).Width - d
+            End If
+            Txt_Ends.Add(Math.Max(x, 0))
+            i += 1
+        Loop
+        g.Dispose()
     End Sub
 End Class

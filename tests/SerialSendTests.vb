@@ -1,0 +1,47 @@
+Imports System.IO
+
+Public Class SerialSendTests
+
+    <Fact>
+    Public Sub FindLedListsTheSignAndSendsATwoRowProgram()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "serialsend" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Using sign As New SignStandIn("--out", dir)
+            UiThread.Run(Sub()
+                             Dim f As MainForm = newstm32.My.MyProject.Forms.MainForm
+                             f.Show()
+                             Dim keep As String = f.RTF1.Text, x As Integer = LED_X, y As Integer = LED_Y
+                             LED_Type = "F"
+                             f.RTF1.Text = "[ID001]20102030110008080620[TFONT]Arial[TFONT][TEXT]ABCDEFGHIJ[TEXT][ID001]" &
+                                 "[ID002]20202030110008080610[TFONT]Arial[TFONT][TEXT]Scrolling text over two screens: the quick brown fox jumps over the lazy dog[TEXT][ID002]"
+                             f.FindLEDTool.PerformClick()
+                             Dim c As FindCOM = newstm32.My.MyProject.Forms.FindCOM
+                             Assert.Contains("F16320S-/dev/ttyUSB0(V1.0)", c.ListBox1.Items.Cast(Of String))
+                             c.ListBox1.SelectedItem = "F16320S-/dev/ttyUSB0(V1.0)"
+                             Assert.Equal("/dev/ttyUSB0", c.Te6.Text)
+                             c.Button1.PerformClick()
+                             sign.WaitFor("(command CD)")
+                             UiThread.Pump(300)
+                             Assert.Equal(c.Jindu1.Maximum, c.Jindu1.Value)
+                             Assert.Equal(GetINI("COMtext", "COM_Text3", "", LanguageFile), c.ZktextTool.Text)
+                             c.Close()
+                             Assert.True(f.Enabled And f.SendLEDTool.Enabled)
+                             f.RTF1.Text = keep
+                             LED_X = x
+                             LED_Y = y
+                         End Sub)
+        End Using
+        Dim image As Byte() = File.ReadAllBytes(Path.Combine(dir, "serial-image.bin"))
+        Directory.Delete(dir, True)
+        ' Row 1, paged, fits one 320-column screen: header, one flash byte, 160 column pairs x 5 bytes.
+        Assert.Equal(New Byte() {0, 0, 0, 0, 0, 0, 2, 2, 1, 2, 3, 0, 1}, image.Take(13).ToArray())
+        Assert.True(image.Skip(14).Take(800).Any(Function(v) v <> 0))
+        Assert.True(image.Skip(814).Take(1024 - 814).All(Function(v) v = 0))
+        ' Row 2 scrolls over more than one screen and starts at the next 256-byte block.
+        Assert.Equal(New Byte() {0, 0, 0, 0, 0, 0, 1, 2, 2, 2, 3, 0}, image.Skip(1024).Take(12).ToArray())
+        Dim n As Integer = image(1036)
+        Assert.True(n >= 2)
+        Assert.Equal(1024 + ((13 + n * 801 + 255) \ 256) * 256, image.Length)
+    End Sub
+
+End Class
