@@ -179,9 +179,9 @@ A:
                     LED_Gif_Action = True
                 End If
 
-                Bi = InStrRev(strCom1, "COM")
+                Bi = InStr(strCom1, "-") + 1
                 StrPort_Str = InStr(strCom1, "(")
-                ' The port name runs from the last "COM" up to the first "(".
+                ' The port name runs from after the first "-" up to the first "(".
                 Com_Nuber = Mid(strCom1, Bi, StrPort_Str - Bi)
 
                 ComTool1.Image = SysI.Images(0)
@@ -199,7 +199,7 @@ A:
                 ' it. Otherwise the user picks from FindCOM.
                 If FindCom_OK(Find_Com_ID_data) = True Then
                     strCom1 = Find_Com_ID_data
-                    Bi = InStrRev(strCom1, "COM")
+                    Bi = InStr(strCom1, "-") + 1
                     StrPort_Str = InStr(strCom1, "(")
                     Com_Nuber = Mid(strCom1, Bi, StrPort_Str - Bi)
                     Module1.Com_Nuber = Com_Nuber
@@ -216,6 +216,7 @@ A:
 
                     Support.ShowForm(FindCOM, 0, Me)
                     SendData_DF_Turn = True '发送自定义文本
+                    SendData_DF_Ci = 0
                     Me.Enabled = False
 
                     FindCOM.ListBox1.SelectionMode = SelectionMode.MultiExtended
@@ -305,6 +306,16 @@ A:
         LoginForm1.Show()
         Me.Enabled = False
 
+    End Sub
+
+    Private Sub BDTTool1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BDTTool1.Click
+        Support.ShowForm(BDT, 0, Me)
+        Me.Enabled = False
+    End Sub
+
+    Private Sub OFF_ON1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OFF_ON1.Click, KJDH1.Click
+        Support.ShowForm(OFF_ON, 0, Me)
+        Me.Enabled = False
     End Sub
 
     Private Sub Sys_LED1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_LED1.Click
@@ -585,5 +596,118 @@ aaa:
     End Function
 
     Private Sub fsong()
+        LEDSysForm.fsong(SerialPort1, Hexsj)
+    End Sub
+
+    ''' <summary>
+    ''' The probe's reply (LED_Find_Com), 8 bytes: CC, type letter, 00, width (2 bytes), height, colour
+    ''' (low nibble 0 = single), version. It becomes a FindCOM item such as "F16320S-COM3(V1.0)".
+    ''' </summary>
+    Private Sub ComSP1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles ComSP1.DataReceived
+        Dim b(ComSP1.BytesToRead - 1) As Byte
+        ComSP1.Read(b, 0, b.Length)
+        strDataS = strDataS & BitConverter.ToString(b).Replace("-", "")
+        If strDataS.Length = 16 Then Me.BeginInvoke(New EventHandler(AddressOf ComSP1_Found), Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub ComSP1_Found(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Mid(strDataS, 1, 2) <> "CC" Then Exit Sub
+        FindCOM.ListBox1.Items.Add(Chr(HexToDec(Mid(strDataS, 3, 2))) & Format(HexToDec(Mid(strDataS, 11, 2)), "00") & HexToDec(Mid(strDataS, 7, 4)) _
+            & IIf(Mid(strDataS, 14, 1) = "0", "S", "D") & "-" & ComSP1.PortName & "(V" & Mid(strDataS, 15, 1) & "." & Mid(strDataS, 16, 1) & ")")
+        LED_COM_Ture_Ci += 1
+    End Sub
+
+    ''' <summary>The sign's answer to a frame on SerialPort1: CC taken, EE refused.</summary>
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+        Dim b(SerialPort1.BytesToRead - 1) As Byte
+        SerialPort1.Read(b, 0, b.Length)
+        strData = BitConverter.ToString(b)
+        Me.BeginInvoke(New EventHandler(AddressOf SerialPort1_Reply), Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' A program send (Data_Send) goes on after each CC with the next 256-byte block of the row
+    ''' Usa_Cii, or CD for an empty row, until every row is sent; a clock frame ends at its answer.
+    ''' </summary>
+    Private Sub SerialPort1_Reply(ByVal sender As Object, ByVal e As System.EventArgs)
+        If strData <> "CC" And strData <> "EE" Then Exit Sub
+        If strData = "CC" And LED_Com_Str_Type <> "jiaoshi" Then
+            Timer4.Enabled = False
+            Gund += 1
+            Jindu1.Value = Gund
+            If SendData_DF_Turn = True Then FindCOM.Jindu1.Value = Gund
+            Usa_JS += 1
+            If Usa_JS >= Usa_Ci(Usa_Cii) Then Usa_Cii += 1 : Usa_JS = 0
+            If Usa_Cii < IIf(LED_Type = "F", LED_B_C_F_long, 10) Then
+                If Hexdata(Usa_Cii) = "" Then
+                    Hexsj = "7ECD000000CD7E"
+                Else
+                    Dim DFG As String = "DD0000" & Usa_Zy(Mid(Hexdata(Usa_Cii), Usa_JS * 512 + 1, 512))
+                    Hexsj = "7E" & DFG & JYda(DFG) & "7E"
+                End If
+                fsong()
+                Timer4.Enabled = True
+                Exit Sub
+            End If
+            Jindu1.Value = Jindu1.Maximum
+            If SendData_DF_Turn = True Then FindCOM.Jindu1.Value = Jindu1.Maximum
+        End If
+        Link_End(strData = "CC")
+    End Sub
+
+    ''' <summary>No answer within Timer4's 3 seconds: a program frame is sent again while Eixt lasts.</summary>
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        If LED_Com_Str_Type <> "jiaoshi" And Eixt > 0 Then
+            Eixt -= 1
+            fsong()
+        Else
+            Link_End(False)
+        End If
+    End Sub
+
+    ''' <summary>Ends a clock or program send: closes the port, reports and enables the window again.</summary>
+    Private Sub Link_End(ByVal ok As Boolean)
+        Timer4.Enabled = False
+        If SerialPort1.IsOpen Then SerialPort1.Close()
+        If SendData_DF_Turn = True Then
+            FindCOM.ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+        Else
+            ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+        End If
+        Jindu1.Visible = False
+        ' FindCOM's button goes on with the next sign it listed.
+        SendData_DF_Ci += 1
+        If SendData_DF_Turn = True And SendData_END_Turn(SendData_DF_Ci) <> "" Then
+            If LED_Com_Str_Type = "jiaoshi" Then FindCOM.JiaoShiData_DF(SendData_END_Turn(SendData_DF_Ci)) Else FindCOM.SendData_DF(SendData_END_Turn(SendData_DF_Ci))
+            Exit Sub
+        End If
+        SendData_DF_Ci = 0
+        SendLEDTool.Enabled = True
+        SendledTool2.Enabled = True
+        JiaoShiLED2.Enabled = True
+        JiaoshiLED.Enabled = True
+        If SendData_DF_Turn = False Then Me.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Find LED lists the signs on FindCOM, whose button sends the program to the chosen ones;
+    ''' USB-COM shows them to pick one as the port (Com_Text_XS).
+    ''' </summary>
+    Private Sub FindLEDTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindLEDTool.Click, USBCOMToolStripMenuItem.Click
+        Com_Text_XS = sender Is USBCOMToolStripMenuItem
+        ZktextTool.Text = GetINI("COMtext", "COM_Text6", "", LanguageFile)
+        Me.Enabled = False
+        LED_Find_Com()
+        LED_Com_Str_Type = ""
+        If LED_COM_Ture_Ci = 0 Then
+            ZktextTool.Text = GetINI("COMtext", "COM_Text9", "", LanguageFile)
+            Com_Text_XS = False
+            Me.Enabled = True
+            Exit Sub
+        End If
+        SendData_DF_Ci = 0
+        Support.ShowForm(FindCOM, 0, Me)
+        SendData_DF_Turn = True
+        FindCOM.ListBox1.SelectedIndex = 0
     End Sub
 End Class
