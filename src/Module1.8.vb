@@ -39,7 +39,7 @@ OCERR:
             ' three characters.
             MainForm.RTF1.SelectionStart = AX + 7 - 1
             MainForm.RTF1.SelectionLength = BX - AX - 7
-            DataRTF_Data = Mid(MainForm.RTF1.Text, AX + 7, BX - AX - 7)
+            DataRTF_Data = MainForm.RTF1.SelectedText
 
         End If
     End Function
