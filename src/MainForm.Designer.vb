@@ -2417,6 +2417,9 @@ Partial Class MainForm
         Me.RTF1.Size = New System.Drawing.Size(131, 35)
         Me.RTF1.TabIndex = 13
         Me.RTF1.Text = ""
+        ' Mono selects nothing when a selection ends where a line wraps; the records are read and
+        ' written through selections, so the box does not wrap.
+        Me.RTF1.WordWrap = False
         '
         'PilText
         '
