@@ -391,7 +391,7 @@ Partial Class DtimerForm
         Me.Do1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.Do1.Location = New System.Drawing.Point(74, 69)
         Me.Do1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.Do1.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
+        Me.Do1.MaxDate = New Date(2050, 12, 31, 0, 0, 0, 0)
         Me.Do1.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.Do1.Name = "Do1"
         Me.Do1.ShowUpDown = True

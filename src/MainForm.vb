@@ -91,6 +91,6 @@ Partial Public Class MainForm
     Dim strDat As String
 
     Public Function GetStringSize(ByVal vText As String, ByRef vFont As Font) As Size
-        Return Size.Empty
+        Return TextRenderer.MeasureText(vText, vFont, Size.Empty, TextFormatFlags.NoPadding)
     End Function
 End Class

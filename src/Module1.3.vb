@@ -306,7 +306,7 @@ Partial Module Module1
                     End If
                     NewPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     NewPen.Width = 1
-                    Led_gt.DrawLine(NewPen, j, k, j + 1, k + 1)
+                    Led_gt.FillRectangle(NewPen.Brush, j, k, 1, 1)
                 End If
             Next
         Next
@@ -355,7 +355,7 @@ Partial Module Module1
                     End If
                     NewPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     NewPen.Width = 1
-                    g2.DrawLine(NewPen, i, j, i + 1, j + 1)
+                    g2.FillRectangle(NewPen.Brush, i, j, 1, 1)
                 End If
             Next
         Next

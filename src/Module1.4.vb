@@ -132,8 +132,8 @@ Partial Module Module1
                     End If
                     Pen1.DashStyle = DashStyle.Dot
                     Pen1.Width = 1
-                    ' A dotted one-pixel line from (x, y) toward (x+1, y+1) marks just this pixel.
-                    g.DrawLine(Pen1, x, y, x + 1, y + 1)
+                    ' A one-pixel square at (x, y) marks just this pixel.
+                    g.FillRectangle(Pen1.Brush, x, y, 1, 1)
                 End If
             Next
         Next

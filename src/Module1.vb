@@ -213,7 +213,7 @@ Partial Module Module1
             ' Alignment uses the GDI width of the text, not the sum of glyph widths. Example: a
             ' width of 100 gives an offset of 124 when centred (LED_Al 1) and 248 when
             ' right-aligned (2). At 348 or more, or for any other LED_Al, the line stays at x=0.
-            Dim LED_Size As Size = TXTForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
+            Dim LED_Size As Size = MainForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
 
             If LED_Al = 1 And LED_Size.Width < 348 Then
                 VVY = (348 - LED_Size.Width) \ 2
@@ -245,7 +245,7 @@ Partial Module Module1
                 VVX += LED_X_Zk '加上字体的宽度
             Next
 
-            Dim LED_Size As Size = TXTForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
+            Dim LED_Size As Size = MainForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
 
             If LED_Al = 1 And LED_Size.Width < 348 Then
                 VVY = (348 - LED_Size.Width) \ 2
@@ -276,7 +276,7 @@ Partial Module Module1
             Next
 
             Dim ZKd As Integer = 0
-            Dim LED_Size_ As Size = TXTForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
+            Dim LED_Size_ As Size = MainForm.GetStringSize(FangFC, New Font("MS Shell Dlg 2", 8))
 
             If LED_Al = 1 And LED_Size_.Width < 348 Then
                 ZKd = (348 - LED_Size_.Width) \ 2
@@ -361,7 +361,7 @@ Partial Module Module1
 
                     pencolor.DashStyle = Drawing2D.DashStyle.Dot
                     pencolor.Width = 1
-                    g44.DrawLine(pencolor, DAYGIF, KTESU, DAYGIF + 1, KTESU + 1)
+                    g44.FillRectangle(pencolor.Brush, DAYGIF, KTESU, 1, 1)
                 End If
 
             Next
@@ -440,7 +440,7 @@ L0:
 
                     pencolor.DashStyle = Drawing2D.DashStyle.Dot
                     pencolor.Width = 1
-                    g44.DrawLine(pencolor, KTESU, DAYGIF, KTESU + 1, DAYGIF + 1)
+                    g44.FillRectangle(pencolor.Brush, KTESU, DAYGIF, 1, 1)
                 End If
 
             Next

@@ -2,71 +2,28 @@ Public Class TXTForm
     Inherits System.Windows.Forms.Form
 
 #Region " 取得指定行 "
-    Private Declare Auto Function SendMessage Lib "user32" (ByVal hwnd As IntPtr, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
-
-    Private Declare Auto Function SendMessage Lib "user32" (ByVal hwnd As IntPtr, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As String) As Int32
-
-    Private Const EM_GETLINE = &HC4  ' 從指定行取得內容
-    Private Const EM_GETLINECOUNT = &HBA  ' 取得所有行數      
-    Private Const MAX_CHAR_PER_LINE = 256
-    Private Const EM_LINELENGTH = &HC1    '取得指定行的字元數 
-    Private Const EM_LINEINDEX = &HBB     '取得指定行的索引
     ''' <summary>
-    ''' Returns the text of a zero-based line, without its line break. EM_LINELENGTH takes a
-    ''' character index rather than a line number, so the line's start index is fetched first.
-    ''' Before EM_GETLINE runs, the first characters of the buffer hold its length, as that message
-    ''' requires.
+    ''' Returns the text of a zero-based display line, without its line break; "" past the last line.
     ''' </summary>
     Public Function GetLine(ByVal Text As TextBoxBase, ByVal Line As Integer) As String
-        Dim strTemp As String    '作為目的緩衝 
-        Dim intCount As Integer  '一次可存入緩衝的資料數目 
-        Dim intSize As Integer   '指定行的字元數 
-        Dim intIndex As Integer  '指定行的索引 
-        intIndex = SendMessage(Text.Handle, EM_LINEINDEX, Line, 0)     '取得該行的索引 
-        intSize = SendMessage(Text.Handle, EM_LINELENGTH, intIndex, 0)    '取得該行的字串長度
-        '由於 VB 只是個 Common Controller 開發工具，必須考慮傳統模組間的溝通問題，所以必須要有如在舊版中的轉換動作，
-        '讓緩衝內有適當的量值先住 
-        strTemp = Chr(intSize And 255) & Chr(intSize \ 256) & Space(intSize)
-        '透過 SendMessage 函數將結果傳至緩衝區 
-        intCount = SendMessage(Text.Handle, EM_GETLINE, Line, strTemp)
-        ' EM_GETLINE writes from the start of the buffer and returns how many characters it
-        ' copied. Anything after that count, including the length prefix on an empty line, is
-        ' dropped.
-        Return Strings.Left(strTemp, intCount)  '只傳回有效資料 
+        Dim intIndex As Integer = Text.GetFirstCharIndexFromLine(Line)  '取得該行的索引 
+        If intIndex < 0 Then Return ""
+        Dim intEnd As Integer = Text.GetFirstCharIndexFromLine(Line + 1)
+        If intEnd < 0 Then intEnd = Text.TextLength
+        Return Text.Text.Substring(intIndex, intEnd - intIndex).TrimEnd(vbCr, vbLf)
     End Function
 #End Region
 
     ''' <summary>
-    ''' Counts the lines of the main window's TextBox1, not this dialog's.
+    ''' Counts the display lines, soft wraps included, of the main window's TextBox1, not this dialog's.
     ''' </summary>
     Public Function GetLines() As Int16
         Dim ilinecount As Int16
-        ilinecount = SendMessage(MainForm.TextBox1.Handle, EM_GETLINECOUNT, 0, 0)
+        Do While MainForm.TextBox1.GetFirstCharIndexFromLine(ilinecount) >= 0
+            ilinecount += 1
+        Loop
         Return ilinecount
     End Function
-#Region "得到字符串的厷实大小"
-    Private Declare Function GetWindowDC Lib "user32" (ByVal hwnd As Integer) As Integer
-    Private Declare Function GetTextExtentPoint32 Lib "gdi32" Alias "GetTextExtentPoint32A" (ByVal hdc As Integer, ByVal lpsz As String, ByVal cbString As Integer, ByRef lpSize As Size) As Long
-    Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As Integer, ByVal hdc As Integer) As Integer
-    Public Function GetStringSize(ByVal vText As String, ByRef vFont As System.Drawing.Font) As Size
-        Dim mText As String
-        Dim mTextLenByByte As Integer
-        Dim mScreenHDC As Integer
-        Dim mSize As Size
-        Dim mFont As System.Drawing.Font
-        mText = vText
-        mFont = vFont
-        ' The ANSI call counts bytes, so the length is taken in the default code page. Two
-        ' double-byte characters give 4, not 2.
-        mTextLenByByte = System.Text.Encoding.Default.GetBytes(mText).Length
-        mScreenHDC = GetWindowDC(MainForm.Handle.ToInt32)
-        SelectObject(mScreenHDC, mFont.ToHfont.ToInt32)
-        GetTextExtentPoint32(mScreenHDC, mText, mTextLenByByte, mSize)
-        ReleaseDC(MainForm.Handle.ToInt32, mScreenHDC) '释放DC           
-        Return mSize
-    End Function
-    Private Declare Function SelectObject Lib "gdi32" (ByVal hdc As Integer, ByVal hObject As Integer) As Integer
-#End Region
 
     ''' <summary>
     ''' Button captions are Spanish only when the language file's name contains "Espanol". Every
