@@ -2420,6 +2420,7 @@ Partial Class MainForm
         'PilText
         '
         Me.PilText.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PilText.ForeColor = System.Drawing.Color.Yellow
         Me.PilText.Location = New System.Drawing.Point(350, 360)
         Me.PilText.Name = "PilText"
         Me.PilText.Size = New System.Drawing.Size(110, 33)

@@ -43,6 +43,8 @@ Partial Module Module1
                 For i = 0 To j1
                     .PilText.SelectionStart = i
                     .PilText.SelectionLength = 1
+                    ' Mono reads RTF colours back unnamed; the known colour makes the comparisons below hold.
+                    .PilText.SelectionColor = ColorTranslator.FromOle(ColorTranslator.ToOle(.PilText.SelectionColor))
                     If Asc(MainForm.PilText.SelectedText) <> 13 Or Asc(MainForm.PilText.SelectedText) <> 10 Then   '如果不选到中 
                         ' The font is rebuilt in pixel units, 3 larger than the selection size, so
                         ' it fills the 16-pixel rows.

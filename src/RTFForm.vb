@@ -67,6 +67,8 @@ Public Class RTFForm
         For ss = 0 To MainForm.PilText.TextLength - 1
             MainForm.PilText.SelectionStart = ss
             MainForm.PilText.SelectionLength = 1
+            ' Mono reads RTF colours back unnamed; the known colour makes the comparisons below hold.
+            MainForm.PilText.SelectionColor = ColorTranslator.FromOle(ColorTranslator.ToOle(MainForm.PilText.SelectionColor))
             If (Asc(MainForm.PilText.SelectedText) <> 13) Or (Asc(MainForm.PilText.SelectedText) <> 10) Then
                 Dim ff3 As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak
                 ' The preview font is 3 units larger than the RTF size and uses pixels rather than
@@ -432,17 +434,6 @@ err:
     End Sub
 
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' ToolStrip3 stays hidden, and the form, group box and buttons shrink by its height to
-        ' close the gap.
-        ToolStrip3.Visible = False
-        Me.Height = Me.Height - ToolStrip3.Height
-        RichTextBox1.Top = ToolStrip3.Top + 3
-        GroupBox2.Height = GroupBox2.Height - ToolStrip3.Height + 2
-        Button1.Top = Button1.Top - ToolStrip3.Height
-        Button2.Top = Button2.Top - ToolStrip3.Height
-        Color1.Enabled = False
-
-
         Me.Top = MainForm.Top + 130
         Me.Left = MainForm.Left + (MainForm.Width - Me.Width) / 2
 
