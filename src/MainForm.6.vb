@@ -347,6 +347,7 @@ A:
         Font_CoBx.Items.AddRange(Font_Str)
         If IO.File.Exists(DataFile) Then RTF1.Text = IO.File.ReadAllText(DataFile)
         On_ini = True
+        LED_ini_Ture = True
         led_pag.Enabled = (LED_Type = "F") : TPage1.Enabled = led_pag.Enabled : TPage2.Enabled = led_pag.Enabled
         Dim pag As Integer = Val(GetINI("System", "LED_Pag", "", SystemIniFili))
         If led_pag.SelectedIndex = pag Then
