@@ -40,15 +40,16 @@ Public Class EditorTests
                          r.RichTextBox1.SelectionStart = 6
                          r.PicButton1.PerformClick()
                          newstm32.My.MyProject.Forms.IconForm.P0.PerformClick()
+                         r.Y_ID.Value = 2
+                         UiThread.Pump(1500)
+                         Assert.InRange(Lit(r.PictureBox2.Image, Color.Yellow), 11, 99999)
+                         Assert.Equal(0, Lit(r.PictureBox2.Image, Color.Red))
                          r.RichTextBox1.Select(3, 20)
                          r.Color1.SelectedIndex = 3
                          r.Bfont1.PerformClick()
                          r.ComeText1.PerformClick()
-                         r.Y_ID.Value = 2
-                         UiThread.Pump(1500)
                          r.RichTextBox1.SelectedText = "!"
                          UiThread.Pump(1500)
-                         Assert.InRange(Lit(r.PictureBox2.Image, Color.Yellow), 21, 99999)
                          Assert.InRange(Lit(r.PictureBox2.Image, Color.Lime), 6, 99999)
                          r.Button1.PerformClick()
                          Dim s = Record(1)
