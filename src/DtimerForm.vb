@@ -229,7 +229,8 @@ Public Class DtimerForm
         If JS2.Checked Then
             DataTe += "[DT00]" & DTimetext2.Rtf & "[DT00]"
         Else
-            DataTe += "[DT00]" & DTimetext1.Rtf & "[DT00]"
+            ' Mono writes a \par after the last line and reads it back as one more line; it is dropped.
+            DataTe += "[DT00]" & Replace(DTimetext1.Rtf, "\par" & vbLf & "}", "}") & "[DT00]"
         End If
         DataRTF_Data += DataTe
         Call Data_RTF_Save(ID)

@@ -619,7 +619,8 @@ err:
         ttt = ttt + CStr(Color1.SelectedIndex)
         '18彩色
         ttt = ttt + "[RFONT]" + Font1.Text + "[RFONT]"      '字体
-        ttt = ttt + "[RTF]" + RichTextBox1.Rtf + "[RTF]"
+        ' Mono writes a \par after the last line and reads it back as one more line; it is dropped.
+        ttt = ttt + "[RTF]" + Replace(RichTextBox1.Rtf, "\par" & vbLf & "}", "}") + "[RTF]"
         DataRTF_Data = DataRTF_Data + ttt
 
         Data_RTF_Save(ID)

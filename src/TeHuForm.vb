@@ -136,8 +136,9 @@ Partial Public Class TeHuForm
             Tmp_Strings = Tmp_Strings + CType(XiuZ2.Value + 20, String)
         End If
 
-        Tmp_Strings = Tmp_Strings & "[TE00]" & Tetext1.Rtf & "[TE00]"
-        Tmp_Strings = Tmp_Strings & "[HU00]" & Hutext1.Rtf & "[HU00]"
+        ' Mono writes a \par after the last line and reads it back as one more line; it is dropped.
+        Tmp_Strings = Tmp_Strings & "[TE00]" & Replace(Tetext1.Rtf, "\par" & vbLf & "}", "}") & "[TE00]"
+        Tmp_Strings = Tmp_Strings & "[HU00]" & Replace(Hutext1.Rtf, "\par" & vbLf & "}", "}") & "[HU00]"
         DataRTF_Data = DataRTF_Data + Tmp_Strings
         Call Data_RTF_Save(ID)
     End Sub

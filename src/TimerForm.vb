@@ -195,7 +195,8 @@ Public Class TimerForm
             Timer_data = Timer_data & STTime.Text
         End If
         Timer_data = Timer_data & TimeColor.SelectedIndex
-        Timer_data = Timer_data & "[TX00]" + Timetext1.Rtf + "[TX00]"
+        ' Mono writes a \par after the last line and reads it back as one more line; it is dropped.
+        Timer_data = Timer_data & "[TX00]" + Replace(Timetext1.Rtf, "\par" & vbLf & "}", "}") + "[TX00]"
         Timer_data = Timer_data & "[TXTGS]" & Time_ZY() & "[TXTGS]"
         DataRTF_Data = DataRTF_Data + Timer_data
         Data_RTF_Save(ID)

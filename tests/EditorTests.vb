@@ -67,7 +67,7 @@ Public Class EditorTests
                          Assert.True(r.Bfont1.Checked And r.ComeText1.Checked And Not r.LeftText1.Checked)
                          Assert.Equal(2, r.Y_ID.Value)
                          Assert.Equal(3, r.Color1.SelectedIndex)
-                         Assert.StartsWith("Hi 12 &019&!", r.RichTextBox1.Text)
+                         Assert.Equal("Hi 12 &019&!", r.RichTextBox1.Text)
                          r.RichTextBox1.Text = ""
                          r.Button1.PerformClick()
                          Assert.Equal("", Record(1))
@@ -160,14 +160,16 @@ Public Class EditorTests
                          Assert.Equal("5", Mid(s, 1, 1))
                          Assert.Equal("101111111042", Mid(s, 10, 12))
                          Assert.Equal("wJ7mJ7DJ7yJ9HJ8FJ8S", Data_RTF_Find(s, "[TXTGS]"))
-                         Assert.InRange(Lit(YULAN_Pic(4).Image, Color.Lime), 21, 99999)
+                         Dim l, r As Integer
+                         Assert.InRange(Lit(YULAN_Pic(4).Image, Color.Lime, l, r), 21, 99999)
+                         Assert.InRange(r, 100, 320)
 
                          Open(4, Function(m) m.TimeTool, False)
                          t = newstm32.My.MyProject.Forms.TimerForm
                          Assert.Equal(1, t.To1.SelectedIndex)
                          Assert.False(t.To2.Checked)
                          Assert.Equal(2, t.TimeColor.SelectedIndex)
-                         Assert.Equal("T:", t.Timetext1.Text.TrimEnd())
+                         Assert.Equal("T:", t.Timetext1.Text)
                          t.Button6.PerformClick()
                      End Sub)
     End Sub
@@ -196,6 +198,7 @@ Public Class EditorTests
                          Assert.Equal(Today.AddDays(10), d.Do1.Value.Date)
                          Assert.True(d.Dg2.Checked And d.D03.Checked)
                          Assert.Equal(1, d.DTimeColor.SelectedIndex)
+                         Assert.Equal("D", d.DTimetext1.Text)
                          d.Button6.PerformClick()
                      End Sub)
     End Sub
@@ -217,7 +220,6 @@ Public Class EditorTests
                          Assert.Equal("7", Mid(s, 1, 1))
                          Assert.Equal("11", Mid(s, 10, 2))
                          Assert.Equal("211220", Mid(s, 14, 6))
-                         Assert.Equal("T", t.Tetext1.Text)
                          Assert.InRange(Lit(YULAN_Pic(6).Image, Color.Lime), 21, 99999)
 
                          Open(6, Function(m) m.THTool, False)
@@ -226,6 +228,7 @@ Public Class EditorTests
                          Assert.True(t.TH2.Checked And t.CheckBox1.Checked)
                          Assert.Equal(-3, t.XiuZ1.Value)
                          Assert.Equal(2, t.TeHuColor.SelectedIndex)
+                         Assert.Equal("T", t.Tetext1.Text)
                          t.Button6.PerformClick()
                      End Sub)
     End Sub
