@@ -38,7 +38,7 @@ Public Class GifForm
         Dim openFileDialog As New OpenFileDialog()
 
         With openFileDialog
-            .Filter = "Gif files (*.Gif)|*.Gif"
+            .Filter = "Gif files (*.Gif)|*.Gif;*.gif;*.GIF"
             .FilterIndex = 1
             .Title = GetINI("Botext", "TIPSTEXT6", "", LanguageFile)
             .Multiselect = False
