@@ -1,11 +1,11 @@
 ''' <summary>The page editors, opened from a row's menu as MainForm opens them.</summary>
 Public Class EditorTests
-    ''' <summary>Main window shown, page 1, the row emptied, then the editor opened from the row menu.</summary>
+    ''' <summary>Main window shown, page 1 of a 320x16 sign of type F, the row emptied, then the editor opened from the row menu.</summary>
     Private Shared Function Open(ByVal row As Short, ByVal item As Func(Of MainForm, ToolStripMenuItem), Optional ByVal empty As Boolean = True) As MainForm
         Dim f As MainForm = newstm32.My.MyProject.Forms.MainForm
         f.Show()
         f.Enabled = True
-        LED_Page = 0
+        LED_Page = 0 : LED_Type = "F" : LED_X = 320 : LED_Y = 16
         LED_No = row
         If empty Then Data_RTF_Del(row) : Pic_ID(row, Nothing)
         item(f).PerformClick()
@@ -126,7 +126,6 @@ Public Class EditorTests
                          Using b As New Bitmap(16, 8)
                              b.Save(path, Imaging.ImageFormat.Gif)
                          End Using
-                         LED_X = 320 : LED_Y = 16
                          Open(3, Function(m) m.GIFTool)
                          Dim g = newstm32.My.MyProject.Forms.GifForm
                          g.TextBox1.Text = path
