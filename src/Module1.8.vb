@@ -65,9 +65,10 @@ OCERR:
         AX = InStr(MainForm.RTF1.Text, "[ID" + Str_3(LED_No1 + LED_Page * 10) + "]")
         BX = InStrRev(MainForm.RTF1.Text, "[ID" + Str_3(LED_No1 + LED_Page * 10) + "]")
         If AX <> 0 And BX <> 0 Then
-            ' Removes both markers and the text between them. (Mono's RichTextBox can lose its
-            ' caret when a selection is replaced by nothing, so the text is set whole.)
-            MainForm.RTF1.Text = MainForm.RTF1.Text.Remove(AX - 1, BX - AX + 7)
+            ' Removes both markers and the text between them.
+            MainForm.RTF1.SelectionStart = AX - 1
+            MainForm.RTF1.SelectionLength = BX - AX + 7
+            MainForm.RTF1.SelectedText = ""
         End If
     End Function
     Public Function Data_RTF_Find(ByVal RTF2 As String, ByVal ZTStr As String) As String

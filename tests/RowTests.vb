@@ -3,12 +3,13 @@ Imports System.Reflection
 ''' <summary>The ten program rows of the main window: content, settings, delete, editor, pages.</summary>
 Public Class RowTests
 
-    ' Shows the main window with the given program on page 0. The image lists hold blank art, so
+    ' Shows the main window of a type F sign (ten pages) with the given program on page 0. The image lists hold blank art, so
     ' each image gets its index as red and an icon tells which image it is.
     Private Shared Function Start(ByVal program As String) As MainForm
         Dim f As MainForm = newstm32.My.MyProject.Forms.MainForm
         f.Show()
         f.Enabled = True
+        f.F16Tool.PerformClick()
         For Each il As ImageList In {f.SysA, f.SysS, f.SysT, f.SysF, f.SysI}
             Dim n As Integer = il.Images.Count
             il.ColorDepth = ColorDepth.Depth32Bit
