@@ -75,18 +75,19 @@ Public Class HidSendTests
     Public Sub SendReportsNoDeviceWithoutSignOrForAnotherTypeAndSendsNothingWithoutPrograms()
         For Each hidtype As String In {"", "A", "B"}
             Dim sign As SignStandIn = If(hidtype = "", Nothing, New SignStandIn("--hidtype", hidtype, "--out", Path.GetTempPath()))
-            UiThread.Run(Sub()
-                             Com_Nuber = "COM3"
-                             ' An image left from an earlier send.
-                             newstm32.My.MyProject.Forms.MainForm.SendRTF.Text = New String("0"c, 256)
-                             Send("[ID001]20102030" & If(hidtype = "B", "0", "1") & "10008080621[TFONT]Arial[TFONT][TEXT]AB[TEXT][ID001]")
-                             Assert.Equal(If(hidtype = "B", "COM3", "Com0"), Com_Nuber)
-                             UiThread.Pump(500)
-                         End Sub)
-            If sign IsNot Nothing Then
-                Assert.DoesNotContain(sign.Lines, Function(l) l.Contains("HID image"))
-                sign.Dispose()
-            End If
+            Try
+                UiThread.Run(Sub()
+                                 Com_Nuber = "COM3"
+                                 ' An image left from an earlier send.
+                                 newstm32.My.MyProject.Forms.MainForm.SendRTF.Text = New String("0"c, 256)
+                                 Send("[ID001]20102030" & If(hidtype = "B", "0", "1") & "10008080621[TFONT]Arial[TFONT][TEXT]AB[TEXT][ID001]")
+                                 Assert.Equal(If(hidtype = "B", "COM3", "Com0"), Com_Nuber)
+                                 UiThread.Pump(500)
+                             End Sub)
+                If sign IsNot Nothing Then Assert.DoesNotContain(sign.Lines, Function(l) l.Contains("HID image"))
+            Finally
+                If sign IsNot Nothing Then sign.Dispose()
+            End Try
         Next
     End Sub
 

@@ -17,7 +17,12 @@ Public Class SignStandIn
                                                 If e.Data IsNot Nothing Then SyncLock Lines : Lines.Add(e.Data) : End SyncLock
                                             End Sub
         Proc.BeginOutputReadLine()
-        WaitFor("ready", 20000)
+        Try
+            WaitFor("ready", 20000)
+        Catch
+            Dispose()
+            Throw
+        End Try
     End Sub
 
     ''' <summary>Waits, pumping the window messages, until a printed line contains text; returns that line.</summary>
@@ -37,5 +42,9 @@ Public Class SignStandIn
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Proc.HasExited Then Proc.Kill()
         Proc.WaitForExit(5000)
+        ' A killed stand-in leaves its device links behind; without them the program finds no sign.
+        For Each link As String In {"/dev/hidraw0", "/dev/ttyUSB0"}
+            File.Delete(link)
+        Next
     End Sub
 End Class

@@ -29,6 +29,12 @@ Module Program
             t.Start()
             parts.Add(t)
         Next
+        ' Ready once both sides have linked their device files.
+        For Each link As String In {Options("serial"), Options("hid")}
+            Do Until File.Exists(link)
+                Thread.Sleep(10)
+            Loop
+        Next
         Log("LED sign stand-in ready")
         For Each t As Thread In parts
             t.Join()
