@@ -35,7 +35,11 @@ Public Class Pty
     Public Sub New(ByVal linkPath As String)
         master = posix_openpt(O_RDWR Or O_NOCTTY)
         If master < 0 OrElse grantpt(master) <> 0 OrElse unlockpt(master) <> 0 Then Throw New IOException("no pseudo-terminal")
-        Dim slaveName As String = Marshal.PtrToStringAnsi(ptsname(master))
+        Dim slaveName As String
+        ' ptsname answers in one static buffer, and the serial and USB HID sides start at once.
+        SyncLock GetType(Pty)
+            slaveName = Marshal.PtrToStringAnsi(ptsname(master))
+        End SyncLock
         ' The stand-in keeps the slave open, so the master does not read EIO while the program has the port closed.
         Dim slave As Integer = open(slaveName, O_RDWR Or O_NOCTTY)
         Dim t(255) As Byte
