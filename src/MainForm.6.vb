@@ -673,12 +673,14 @@ aaa:
 
     ''' <summary>Ends a clock or program send: closes the port, reports and enables the window again.</summary>
     Private Sub Link_End(ByVal ok As Boolean)
+        ' Success reads as the settings forms report a CC; failure as the USB HID send reports it.
+        Dim status As String = IIf(ok, GetINI("B&T", "B&TTRLABEL12", "", LanguageFile), GetINI("COMtext", "COM_Text2", "", LanguageFile))
         Timer4.Enabled = False
         If SerialPort1.IsOpen Then SerialPort1.Close()
         If SendData_DF_Turn = True Then
-            FindCOM.ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+            FindCOM.ZktextTool.Text = status
         Else
-            ZktextTool.Text = GetINI("COMtext", IIf(ok, "COM_Text3", "COM_Text2"), "", LanguageFile)
+            ZktextTool.Text = status
         End If
         Jindu1.Visible = False
         ' FindCOM's button goes on with the next sign it listed.

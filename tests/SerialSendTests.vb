@@ -23,7 +23,7 @@ Public Class SerialSendTests
                              sign.WaitFor("(command CD)")
                              UiThread.Pump(300)
                              Assert.Equal(c.Jindu1.Maximum, c.Jindu1.Value)
-                             Assert.Equal(GetINI("COMtext", "COM_Text3", "", LanguageFile), c.ZktextTool.Text)
+                             Assert.Equal(GetINI("B&T", "B&TTRLABEL12", "", LanguageFile), c.ZktextTool.Text)
                              c.Close()
                              Assert.True(f.Enabled And f.SendLEDTool.Enabled)
                              f.RTF1.Text = keep

@@ -12,7 +12,7 @@ Public Class SerialTests
                              UiThread.Pump(300)
                              Assert.Equal("/dev/ttyUSB0", f.ComTool1.Text)
                              Assert.Equal(" Type:F16320S", f.Type1.Text)
-                             Assert.Equal(GetINI("COMtext", "COM_Text3", "", LanguageFile), f.ZktextTool.Text)
+                             Assert.Equal(GetINI("B&T", "B&TTRLABEL12", "", LanguageFile), f.ZktextTool.Text)
                              Assert.True(f.Enabled And f.JiaoShiLED2.Enabled)
                          End Using
                          f.JiaoShiLED2.PerformClick()
