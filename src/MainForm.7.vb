@@ -417,19 +417,19 @@ Partial Public Class MainForm
         g.Clear(Color.Black)
         Do While i < PilText.TextLength
             PilText.Select(i, 1)
-            Dim c As String = PilText.SelectedText, col As Color = PilText.SelectionColor, y As Integer = LED_Ypian + 1
+            ' Mono reads RTF colours back unnamed; the known colour makes the comparisons below hold, as in Pic_Text.
+            Dim c As String = PilText.SelectedText, col As Color = ColorTranslator.FromOle(ColorTranslator.ToOle(PilText.SelectionColor)), y As Integer = LED_Ypian + 1
             Dim f As New Font(PilText.SelectionFont.Name, PilText.SelectionFont.Size + 3, PilText.SelectionFont.Style, GraphicsUnit.Pixel)
-            ' Colours by value: Mono's RichTextBox gives them unnamed, so = Color.Red would not match.
-            If col.ToArgb = Color.White.ToArgb Then col = Color.Yellow
+            If col = Color.White Then col = Color.Yellow
             If c = "&" And InStr(Mid(PilText.Text, i + 2, 4), "&") = 4 Then
                 Dim n As Integer = Val(Mid(PilText.Text, i + 2, 3))
-                g.DrawImage(If(col.ToArgb = Color.Red.ToArgb, Ac_f.Images(n), Picflash(col, n, False)), x, 0)
+                g.DrawImage(If(col = Color.Red, Ac_f.Images(n), Picflash(col, n, False)), x, 0)
                 x += 16
                 i += 4
             Else
                 Dim w As Integer = TextRenderer.MeasureText(g, "D" & c, f).Width - TextRenderer.MeasureText(g, "D", f).Width
                 Dim b As New Bitmap(18, 18)
-                If col.ToArgb = Color.Red.ToArgb Or col.ToArgb = Color.Lime.ToArgb Or col.ToArgb = Color.Yellow.ToArgb Then
+                If col = Color.Red Or col = Color.Lime Or col = Color.Yellow Then
                     If InStr("yjgpq", c) > 0 Then y = -1
                     TextRenderer.DrawText(Graphics.FromImage(b), c, f, New Point(-2, 0), col)
                 Else
