@@ -147,6 +147,11 @@ Public Class MenuTests
                       Assert.False(f.led_pag.Enabled)
                       f.F16Tool.PerformClick()
                       Assert.Equal("F", GetINI("System", "LED_Type", "", Dir & "\System.ini"))
+                      ' The rich-text editor opened next keeps the program's size list, whose index 3 is its default.
+                      LED_No = 1 : Data_RTF_Del(1)
+                      f.RtfTool.PerformClick()
+                      Assert.Equal("8.1", newstm32.My.MyProject.Forms.RTFForm.FontSize1.Text)
+                      newstm32.My.MyProject.Forms.RTFForm.Button2.PerformClick()
                   End Sub)
     End Sub
 
