@@ -631,7 +631,7 @@ Errorzxz:
         Txt_Ends.Clear()
         Dim g As Graphics = Graphics.FromImage(Txt_Strip), x As Integer = point.X, i As Integer = 1
         g.Clear(Color.Black)
-        Dim d As Integer = TextRenderer.MeasureText(g, "D", font).Width
+        Dim d As Integer = TextRenderer.MeasureText(g, "D", font).Width, lit As Integer = 0
         Do While i <= text.Length
             Dim c As String = Mid(text, i, 1), k As Integer = If(c = "~" And i < text.Length, Asc(Mid(text, i + 1, 1)), 0)
             If k > 48 And k < 77 Then
@@ -640,9 +640,16 @@ Errorzxz:
                 i += 1
             Else
                 TextRenderer.DrawText(g, c, font, New Point(x, point.Y), color)
+                ' DrawText sets the letter right of x by its padding, past the measured advance:
+                ' the end takes in the letter's last lit column.
+                For cx As Integer = Math.Max(x, 0) To Math.Min(x + 2 * d, Txt_Strip.Width - 1)
+                    For cy As Integer = 0 To LED_Y + 1
+                        If Txt_Strip.GetPixel(cx, cy).ToArgb() <> Color.Black.ToArgb() Then lit = cx + 1
+                    Next
+                Next
                 x += TextRenderer.MeasureText(g, "D" & c, font).Width - d
             End If
-            Txt_Ends.Add(Math.Max(x, 0))
+            Txt_Ends.Add(Math.Max(Math.Max(x, lit), 0))
             i += 1
         Loop
         g.Dispose()
