@@ -5,6 +5,8 @@ Imports System.math
 Partial Module Module1
     Function FONT_Find(ByVal ZKstr As String) As String
         On Error GoTo OCERR
+        ' A name the list does not take leaves the last one found, so that one is let go first.
+        Font_CoBx.SelectedIndex = -1
         Font_CoBx.Text = ZKstr  '设置要查找的字体名称
         ' An empty read-back means the name was not taken, so the fallback is Arial (the font
         ' standing in for it where Arial is not installed) and then the first entry, as on any error.

@@ -14,6 +14,8 @@ Public Class SerialSendTests
                              LED_Type = "F"
                              f.RTF1.Text = "[ID001]20102030110008080620[TFONT]Arial[TFONT][TEXT]ABCDEFGHIB[TEXT][ID001]" &
                                  "[ID002]20202030110008080610[TFONT]Arial[TFONT][TEXT]Scrolling text over two screens: the quick brown fox jumps over the lazy dog[TEXT][ID002]"
+                             ' Another font found before (a text animation's) leaves Arial's stand-in as it is.
+                             FONT_Find(Font_Str(0))
                              f.FindLEDTool.PerformClick()
                              Dim c As FindCOM = newstm32.My.MyProject.Forms.FindCOM
                              Assert.Contains("F16320S-/dev/ttyUSB0(V1.0)", c.ListBox1.Items.Cast(Of String))
