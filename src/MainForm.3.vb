@@ -318,6 +318,9 @@ Err1:
                 Picture_file = Data_RTF_Find(DataRTF_Data, "[PI" & i & "]")
                 If Dir(Picture_file) <> "" Then
                     PicForm.ListBox1.Items.Add(Picture_file)
+                    ' After a removed file the later ones move up: the record keeps [PI0] to [PIn]
+                    ' and, below, the count n + 1, as the list and the other readers take them.
+                    DataRTF_Data = Replace(DataRTF_Data, "[PI" & i & "]", "[PI" & aa & "]")
                     aa = aa + 1
                 Else
                     ' A listed file that no longer exists is removed from the record, and the
@@ -326,6 +329,10 @@ Err1:
                     Call Data_RTF_Save(LED_No)
                 End If
             Next
+            If aa <= amax Then
+                DataRTF_Data = Mid(DataRTF_Data, 1, 9) & Format(aa, "00") & Mid(DataRTF_Data, 12)
+                Call Data_RTF_Save(LED_No)
+            End If
             PicForm.Tu_Yu_ADD(aa)
         End If
 

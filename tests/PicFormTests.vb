@@ -65,7 +65,15 @@ Public Class PicFormTests
                          File.Delete(p(0))
                          M.Pi_Picture()
                          Assert.Equal({p(1)}, F.ListBox1.Items.Cast(Of String).ToArray())
-                         Assert.DoesNotContain("[PI0]", DataRTF_Data)
+                         F.Button6.PerformClick()
+                         Data_RTF_Load(8)
+                         Assert.Equal("30002030101[PI0]" & p(1) & "[PI0]", DataRTF_Data)
+                         ' The next start shows the file that is left, and so does the next open.
+                         Pic_ID(8, Nothing)
+                         M.Program_ini()
+                         Assert.NotNull(YULAN_Pic(8).Image)
+                         M.Pi_Picture()
+                         Assert.Equal({p(1)}, F.ListBox1.Items.Cast(Of String).ToArray())
 
                          F.ListBox1.Items.Clear()
                          F.Button5.PerformClick()
