@@ -180,10 +180,16 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' The program is kept in DataFile for the next start, and the ports are let go.
+    ''' The program is kept in DataFile for the next start.
     ''' </summary>
     Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         IO.File.WriteAllText(DataFile, RTF1.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The ports are let go once the window is closed.
+    ''' </summary>
+    Private Sub MainForm_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         If SerialPort1.IsOpen Then SerialPort1.Close()
         If ComSP1.IsOpen Then ComSP1.Close()
     End Sub
