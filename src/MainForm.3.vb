@@ -79,7 +79,8 @@ Partial Public Class MainForm
         ShowForm(RTFForm, 0, Me)
 
         RTFForm.Font1.Items.AddRange(Font_Str)
-        ' A12_Ture_Flase may have filled the list of the hidden editor; RTF_ini's indexes are into Font_Size_Str.
+        ' A12_Ture_Flase may have filled the list of the hidden editor; RTF_ini's indexes are
+        ' into Font_Size_Str.
         RTFForm.FontSize1.Items.Clear()
         RTFForm.FontSize1.Items.AddRange(Font_Size_Str)
         RTFForm.ToolS3.Items.Add("16")
