@@ -324,12 +324,12 @@ Err1:
                     DataRTF_Data = Replace(DataRTF_Data, "[PI" & i & "]", "[PI" & aa & "]")
                     aa = aa + 1
                 Else
-                    ' A listed file that no longer exists is removed from the record, and the
-                    ' record is saved at once. aa counts only the files found.
+                    ' A listed file that no longer exists is removed from the record. aa counts
+                    ' only the files found.
                     DataRTF_Data = Data_RTF_Del_ZY(DataRTF_Data, "[PI" & i & "]")
-                    Call Data_RTF_Save(LED_No)
                 End If
             Next
+            ' With a file removed, the record is saved once, numbered and counted anew.
             If aa <= amax Then
                 DataRTF_Data = Mid(DataRTF_Data, 1, 9) & Format(aa, "00") & Mid(DataRTF_Data, 12)
                 Call Data_RTF_Save(LED_No)
