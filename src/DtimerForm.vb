@@ -378,6 +378,8 @@ Public Class DtimerForm
         If itm = 2 Then DTBrush = Brushes.Lime
         Dim PointTimer As New PointF(0, 0)     '定义写入文字坐标参数
         grap.DrawString(Picstr, DTFont, DTBrush, PointTimer) '写入文字
+        grap.Dispose()
+        DTFont.Dispose()
         Return PicBmp
 
     End Function
@@ -557,6 +559,7 @@ Public Class DtimerForm
             ' The stay-time list is disabled when Text_Qu of the drawn text exceeds LED_X.
             If Text_Qu(Picstr) > LED_X Then STtime.Enabled = False Else STtime.Enabled = True
             grap.Dispose()
+            DTFont.Dispose()
         End If
         Return PicBmp
 
@@ -591,7 +594,7 @@ Public Class DtimerForm
 
             End If
             Dim iC As Integer
-            iC = DTimeColor.SelectedIndex
+            iC = DTimeColor1.SelectedIndex
             DTFont = New Font("Arial", 12)         '定义文字字体和大小
             DTBrush = Brushes.Yellow
             If iC = 0 Then DTBrush = Brushes.Yellow
@@ -601,6 +604,7 @@ Public Class DtimerForm
             grap.DrawString(Picstr, DTFont, DTBrush, PointTimer) '写入文字
             If Text_Qu(Picstr) > LED_X Then STtime.Enabled = False Else STtime.Enabled = True
             grap.Dispose()
+            DTFont.Dispose()
         End If
         Return PicBmp
 
@@ -646,11 +650,13 @@ Public Class DtimerForm
     ''' the button countdown.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim OldImage As Image = PictureBox1.Image
         If JS1.Checked = True Then
             PictureBox1.Image = DTimer_Pil1()
         Else
             PictureBox1.Image = DTimer_Pil1DS()
         End If
+        If OldImage IsNot Nothing Then OldImage.Dispose()
 
 
     End Sub
@@ -710,7 +716,7 @@ Public Class DtimerForm
                 DayStr = 0
             End If
         Else
-            If Now() < Do_Date Then
+            If Now() < Do_Date And Ds_Date <= Now() Then
                 DayStr = DateDiff(DateInterval.Second, Ds_Date, Now())    '计时
             Else
                 DayStr = 0
