@@ -7,7 +7,9 @@ Public Class FindCOM
     Private Sub FindCOM_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainForm.SendLEDTool.Enabled = True            '恢复发送屏选择菜单
         MainForm.SendledTool2.Enabled = True
-        MainForm.ZktextTool.Text = GetINI("MENU", "STATUS", "", LanguageFile)         '状态为准备完毕
+        If Not (Com_Text_XS = True And Me.ListBox1.SelectedIndex <> -1) Then
+            MainForm.ZktextTool.Text = GetINI("MENU", "STATUS", "", LanguageFile)         '状态为准备完毕
+        End If
         If MainForm.JiaoshiLED.Enabled = False Then
             MainForm.JiaoShiLED2.Enabled = True
             MainForm.JiaoshiLED.Enabled = True
@@ -168,7 +170,7 @@ Public Class FindCOM
                  & "(" & GetINI("COMtext", "COM_Text8", "", LanguageFile) & FindCom_data(Me.ListBox1.Text()) & ")"
                 Me.Close()
             End If
-        Else
+        ElseIf Me.ListBox1.SelectedIndex <> -1 Then
             Reading_ld = 0
             ' Selected items are stored in list order, and an empty string after the last one
             ' marks the end. Only the first is sent here.

@@ -19,6 +19,10 @@ Public Class SerialSendTests
                              f.FindLEDTool.PerformClick()
                              Dim c As FindCOM = newstm32.My.MyProject.Forms.FindCOM
                              Assert.Contains("F16320S-/dev/ttyUSB0(V1.0)", c.ListBox1.Items.Cast(Of String))
+                             ' With no sign chosen, the send button does nothing.
+                             c.ListBox1.ClearSelected()
+                             c.Button1.PerformClick()
+                             Assert.True(c.Button1.Enabled And c.ListBox1.Enabled)
                              c.ListBox1.SelectedItem = "F16320S-/dev/ttyUSB0(V1.0)"
                              Assert.Equal("/dev/ttyUSB0", c.Te6.Text)
                              c.Button1.PerformClick()
