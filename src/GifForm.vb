@@ -1,6 +1,7 @@
 Public Class GifForm
     Private Gif_P As Boolean = True
     Private Gif_Yu_data As Single = 4
+    Private Gif_Last As Single = 0
 
     Private Sub GifForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim ID As Short
@@ -16,7 +17,6 @@ Public Class GifForm
         GB1.Font = FontNew
         GLabel1.Text = GetINI("PICTURES", "GLABEL1", "", LanguageFile) & ":"
         GLabel1.Font = FontNew
-        Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":" & Gif_Yu_data & "K"
         Label1.Font = FontNew
         If InStr(LanguageFile, "Espanol") <> 0 Then
             Button5.Text = "Okay"
@@ -31,6 +31,7 @@ Public Class GifForm
         Else
             Gif_Yu_data = 4
         End If
+        Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":" & Gif_Yu_data & "K"
         Me.Top = MainForm.Top + 90
         Me.Left = MainForm.Left + (MainForm.Width - Me.Width) / 2
     End Sub
@@ -54,6 +55,7 @@ Public Class GifForm
             ' When the balance goes negative, the file is rejected and the balance resets to 12K
             ' or 120K.
             If Gif_Yu_data < 0 Then
+                Gif_Last = 0
                 If MessageBox.Show(GetINI("B&T", "B&TTRLABEL22", "", LanguageFile), GetINI("Botext", "TIPS1", "", LanguageFile), MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                     If LED_Type = "F" Then
                         Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":12K"
@@ -65,6 +67,7 @@ Public Class GifForm
                 End If
             Else
                 TextBox1.Text = sFile
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 PictureBox1.Image = Image.FromFile(sFile)
                 Gif_P = True
             End If
@@ -74,9 +77,12 @@ Public Class GifForm
         Dim img As New Bitmap(s)
         Dim frameDim As New Imaging.FrameDimension(img.FrameDimensionsList(0))
         Dim intCount As Integer = img.GetFrameCount(frameDim)
-        ' Each chosen file subtracts its cost in K and nothing adds a previous file's cost back.
+        img.Dispose()
+        ' Each chosen file subtracts its cost in K and the previous file's cost is added back.
         ' Example: 10 frames at LED_X 64 by LED_Y 16 gives 10*16*64/4/1024 = 2.5K.
-        Gif_Yu_data -= ((intCount * LED_Y * LED_X) / 4) / 1024
+        Dim cost As Single = CSng(((intCount * LED_Y * LED_X) / 4) / 1024)
+        Gif_Yu_data += Gif_Last - cost
+        Gif_Last = cost
         Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":" & Gif_Yu_data & "K"
     End Function
 
@@ -149,7 +155,9 @@ Public Class GifForm
    
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         On Error GoTo L0
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Bitmap.FromFile(TextBox1.Text)
+        Gif_P = True
         Exit Sub
 ' An unreadable path disables saving, so OK clears the slot instead.
 L0:     Gif_P = False

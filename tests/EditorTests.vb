@@ -128,6 +128,8 @@ Public Class EditorTests
                          End Using
                          Open(3, Function(m) m.GIFTool)
                          Dim g = newstm32.My.MyProject.Forms.GifForm
+                         ' A path typed by hand fails to load until it is whole.
+                         g.TextBox1.Text = path.Remove(path.Length - 1)
                          g.TextBox1.Text = path
                          Assert.NotNull(g.PictureBox1.Image)
                          g.Button5.PerformClick()
