@@ -11,22 +11,23 @@ Public Class LEDSysForm
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim size As Integer
         size = CInt(SerialPort1.BytesToRead)
-        ReDim mRecvByte(size - 1)
-        SerialPort1.Read(mRecvByte, 0, size)
-        ' DataReceived runs off the UI thread, so decoding is marshalled to the form. mRecvByte is
-        ' shared by both ports and is overwritten by the next batch.
-        BeginInvoke(New EventHandler(AddressOf ONMLoadA), Me, EventArgs.Empty)
+        Dim buf(size - 1) As Byte
+        SerialPort1.Read(buf, 0, size)
+        ' DataReceived runs off the UI thread, so decoding is marshalled to the form with this
+        ' batch's own bytes.
+        BeginInvoke(New EventHandler(AddressOf ONMLoadA), buf, EventArgs.Empty)
     End Sub
     Private Sub SerialPort2_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort2.DataReceived
         Dim size As Integer
         size = CInt(SerialPort2.BytesToRead)
-        ReDim mRecvByte(size - 1)
-        SerialPort2.Read(mRecvByte, 0, size)
-        BeginInvoke(New EventHandler(AddressOf ONMLoadA), Me, EventArgs.Empty)
+        Dim buf(size - 1) As Byte
+        SerialPort2.Read(buf, 0, size)
+        BeginInvoke(New EventHandler(AddressOf ONMLoadA), buf, EventArgs.Empty)
     End Sub
 
     Sub ONMLoadA(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim i As Integer
+        mRecvByte = sender
         strData = ""
         For i = 0 To UBound(mRecvByte)
             ' Each byte becomes two uppercase hex digits. For example, 0x0A gives "0A", so the
@@ -80,6 +81,8 @@ Public Class LEDSysForm
                     ComboBox5.SelectedIndex = 0
                 Case 21
                     ComboBox5.SelectedIndex = 1
+                Case 22
+                    ComboBox5.SelectedIndex = 2
             End Select
             ComboBox6.SelectedIndex = Val(Mid(strData, 20, 1))
             If SerialPort1.IsOpen = True Then SerialPort1.Close()
@@ -113,6 +116,8 @@ Public Class LEDSysForm
             If SerialPort1.IsOpen = True Then SerialPort1.Close()
             Timer2.Enabled = False
             text1.Text = GetINI("COMtext", "COM_Text2", "", LanguageFile)
+            Button2.Enabled = True
+            Button3.Enabled = True
         End If
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -152,6 +157,7 @@ Public Class LEDSysForm
 a:
         text1.Text = GetINI("LEDSYSForm", "SLABEL25", "", LanguageFile)
         Timer1.Enabled = False
+        Timer2.Enabled = False
         Button3.Enabled = True
         If SerialPort1.IsOpen = True Then SerialPort1.Close()
     End Sub
@@ -502,6 +508,7 @@ b:
         Button3.Enabled = True
         Button2.Enabled = True
         If SerialPort1.IsOpen = True Then SerialPort1.Close()
+        If SerialPort2.IsOpen = True Then SerialPort2.Close()
     End Sub
 
     ''' <summary>

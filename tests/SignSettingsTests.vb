@@ -88,7 +88,7 @@ Public Class SignSettingsTests
                                  h.ComboBox1.Text = {"8", "16"}(s)
                                  h.ComboBox8.SelectedIndex = 4 - s
                                  h.ComboBox7.SelectedIndex = s : h.ComboBox4.SelectedIndex = s : h.ComboBox3.SelectedIndex = s : h.ComboBox6.SelectedIndex = s
-                                 If s = 0 Then h.Sao8.Checked = True Else h.Sao4.Checked = True
+                                 If s = 0 Then h.Sao8.Checked = True Else h.Sao4.Checked = True : h.ComboBox5.SelectedIndex = 2
                                  Ask(sign, h.Button2, "FA")
                                  h.ComboBox2.SelectedIndex = 5 : h.ComboBox8.SelectedIndex = 9 : h.ComboBox6.SelectedIndex = 1 - s : h.Sao16.Checked = True
                                  Ask(sign, h.Button3, "FB")
@@ -97,6 +97,7 @@ Public Class SignSettingsTests
                                  Assert.Equal(4 - s, h.ComboBox8.SelectedIndex)
                                  Assert.Equal(s, h.ComboBox6.SelectedIndex)
                                  Assert.True(If(s = 0, h.Sao8, h.Sao4).Checked)
+                                 Assert.Equal(2 * s, h.ComboBox5.SelectedIndex)
                              Next
                              Assert.Equal(" Type:F16320", f.Type1.Text)
                              h.Button5.PerformClick()
