@@ -69,6 +69,17 @@ Partial Public Class MainForm
         TR_Picture = 0
     End Function
 
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
+
+    Private Function IconFromBitmap(ByVal bmp As Bitmap) As System.Drawing.Icon
+        Dim h As IntPtr = bmp.GetHicon
+        Try
+            Return CType(System.Drawing.Icon.FromHandle(h).Clone(), System.Drawing.Icon)
+        Finally
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(h)
+        End Try
+    End Function
+
     Public Function RTF_Picture() As Short
         Dim t As Integer
 
@@ -212,7 +223,7 @@ Err1:
         ' Image 4 is the glyph TR_Picture shows for a "TXT" slot (2 + 2). Pic, Gif, Time and DTime
         ' use 5, 6, 7 and 8 the same way.
         myicon = SysI.Images(4)
-        TXTForm.Icon = System.Drawing.Icon.FromHandle(myicon.GetHicon)
+        TXTForm.Icon = IconFromBitmap(myicon)
 
         ShowForm(TXTForm, 0, Me)
 
@@ -290,7 +301,7 @@ Err1:
         Me.Enabled = False
         Dim myicon As Bitmap
         myicon = SysI.Images(5)
-        PicForm.Icon = System.Drawing.Icon.FromHandle(myicon.GetHicon)
+        PicForm.Icon = IconFromBitmap(myicon)
 
     End Function
 
@@ -348,7 +359,7 @@ Err1:
         Me.Enabled = False
         Dim myicon As Bitmap
         myicon = SysI.Images(6)
-        GifForm.Icon = System.Drawing.Icon.FromHandle(myicon.GetHicon)
+        GifForm.Icon = IconFromBitmap(myicon)
     End Function
 
     Public Function Gif_ini() As Short
@@ -386,7 +397,7 @@ err1:
     Public Function Time_Picture() As Short
         Dim myicon As Bitmap
         myicon = SysI.Images(7)
-        TimerForm.Icon = System.Drawing.Icon.FromHandle(myicon.GetHicon)
+        TimerForm.Icon = IconFromBitmap(myicon)
         ShowForm(TimerForm, 0, Me)
         Dim i As Short
         For i = 4 To 17
@@ -483,7 +494,7 @@ err1:
     Public Function DTime_Picture() As Short
         Dim myicon As Bitmap
         myicon = SysI.Images(8)
-        DtimerForm.Icon = System.Drawing.Icon.FromHandle(myicon.GetHicon())
+        DtimerForm.Icon = IconFromBitmap(myicon)
         ShowForm(DtimerForm, 0, Me)
         Dim i As Integer
 
