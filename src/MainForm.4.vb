@@ -208,7 +208,7 @@ Partial Public Class MainForm
     '文字类对话框调用配置程序，向用户对话框传递数据
     Public Function TeHu_Picture() As Short
         Dim Mybitmap As Bitmap = CType(SysI.Images(9), Bitmap)
-        TeHuForm.Icon = Icon.FromHandle(Mybitmap.GetHicon())
+        TeHuForm.Icon = IconFromBitmap(Mybitmap)
         ShowForm(TeHuForm, 0, Me)
         Dim a As Integer
         ' Duration list is 4 to 17, then 30, so index 6 means 10 and index 14 means 30.
@@ -289,7 +289,7 @@ Partial Public Class MainForm
         ' Text_Judge is False while the dialog is being filled and is set True only at the end.
         Text_Judge = False
         Dim Mybitmap As Bitmap = CType(TXTForm.Ycolor.Images(10), Bitmap)
-        TXTgifForm.Icon = Icon.FromHandle(Mybitmap.GetHicon())
+        TXTgifForm.Icon = IconFromBitmap(Mybitmap)
         TXTgifForm.Text = "TxTGif"
         ShowForm(TXTgifForm, 0, Me)
         TXTgifForm.Font1.Items.AddRange(Font_Str)
