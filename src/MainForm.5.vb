@@ -115,10 +115,10 @@ Partial Public Class MainForm
         str = Val(Mid(RTF1.Text, Po + 8, 2))
         ' When the stored action is below 19, the speed field is reset and its icon redrawn as
         ' speed 3.
-        If Cons <> "" And str < 19 Then
+        If Po <> 0 And Cons <> "" And str < 19 Then
             RTF1.SelectionStart = Po + 9
             RTF1.SelectionLength = 2
-            RTF1.SelectedText = "02"
+            RTF1.SelectedText = "03"
             TS_Picture(LED_No, "3")
         End If
         TA_Picture(LED_No, Cons)
@@ -128,15 +128,17 @@ Partial Public Class MainForm
         ' is 0-based, so Po + 7 here is the character Mid reads at Po + 8. The other fields are
         ' speed at Po + 9, stop time at Po + 11 (two characters each), frame at Po + 13 and
         ' auto-centering at Po + 14 (one character each).
-        RTF1.SelectionStart = Po + 7
-        RTF1.SelectionLength = 2
-        Acto0 = Val(Cons)
-        If Acto0 <= 10 Then
-            ' Action is stored zero-based and padded to two digits: action 1 is written "00" and
-            ' action 12 is written "11". Only actions up to 100 fit the two-character field.
-            RTF1.SelectedText = "0" & (Acto0 - 1)
-        Else
-            RTF1.SelectedText = Acto0 - 1
+        If Po Then
+            RTF1.SelectionStart = Po + 7
+            RTF1.SelectionLength = 2
+            Acto0 = Val(Cons)
+            If Acto0 <= 10 Then
+                ' Action is stored zero-based and padded to two digits: action 1 is written "00" and
+                ' action 12 is written "11". Only actions up to 100 fit the two-character field.
+                RTF1.SelectedText = "0" & (Acto0 - 1)
+            Else
+                RTF1.SelectedText = Acto0 - 1
+            End If
         End If
         Stoptimer(LED_No + (LED_Page * 10))
         ActPil1.Visible = False
@@ -331,9 +333,11 @@ Partial Public Class MainForm
         If ID = 0 Then ID = 10
         TZ_Picture(ID, str)
         Po = InStr(RTF1.Text, "[ID" & (Str_3(LED_No)) & "]")
-        RTF1.SelectionStart = Po + 14
-        RTF1.SelectionLength = 1
-        RTF1.SelectedText = FaIcom(ID - 1)
+        If Po Then
+            RTF1.SelectionStart = Po + 14
+            RTF1.SelectionLength = 1
+            RTF1.SelectedText = FaIcom(ID - 1)
+        End If
     End Sub
     Private Sub TR1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TR9.MouseUp, TR8.MouseUp, TR7.MouseUp, TR6.MouseUp, TR5.MouseUp, TR4.MouseUp, TR3.MouseUp, TR2.MouseUp, TR10.MouseUp, TR1.MouseUp
         Dim Estr As System.Drawing.Point

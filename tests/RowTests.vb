@@ -69,7 +69,7 @@ Public Class RowTests
                          Dim f As MainForm = Start("[ID002]30002030100[ID002][ID012]30101021100[ID012]")
                          Raise(f.TA2, "OnMouseUp")
                          f.ATO19.PerformClick()
-                         Assert.Equal("31802030100", Rec(f, 2))
+                         Assert.Equal("31803030100", Rec(f, 2))
                          Raise(f.TS2, "OnMouseUp")
                          f.S4Tool.PerformClick()
                          Raise(f.TT2, "OnMouseUp")
