@@ -369,7 +369,9 @@ Partial Public Class MainForm
                 ZktextTool.Text = GetINI("COMtext", "COM_Text14", "", LanguageFile)
             End If
             SendLEDTool.Enabled = True
+            DataSend_long = 0
         End If
+        Data_Send_HID = DataSend_long
     End Function
 
 #Region " Windows 窗体设计器生成的代码 "
