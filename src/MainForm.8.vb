@@ -118,6 +118,7 @@ Partial Public Class MainForm
                                 Else
                                     Me.TXT_PIC1(J, xx15, Color_Data_TXT(Val(Mid(DataRTF_Data, 19, 1))), New Point(TextX - 3, LED_Ypian), LED_JM_DQ)
                                 End If
+                                xx15.Dispose()
                                 K = 0
                                 S_L_Type = Fa_LEDSave()  '跟正常 写入1屏数据
                                 If LED_Yz = 2 Then DR = "0" & Hex(Val(Mid(DataRTF_Data, 19, 1))) ' 读取背景颜色 二行背景颜色
@@ -284,7 +285,7 @@ Partial Public Class MainForm
             If LED_Type = "F" Then
                 ' Marks the slot after the last packed program as empty with one block, unless all
                 ' 100 are used.
-                If LED_B_C_F_long < 100 Then
+                If LED_B_C_F_long <= 100 Then
                     Usa_Ci(LED_B_C_F_long - 1) = 1
                     Hexdata(LED_B_C_F_long - 1) = ""
                 End If
@@ -361,12 +362,14 @@ Partial Public Class MainForm
                 End If
 
                 SendLEDTool.Enabled = True
+                SendledTool2.Enabled = True
             End If
 
 
         Else
 
             SendLEDTool.Enabled = True
+            SendledTool2.Enabled = True
             ZktextTool.Text = GetINI("COMtext", "COM_Text15", "", LanguageFile)
 
         End If
