@@ -52,10 +52,10 @@ Partial Public Class MainForm
     Friend FrmMy As MainForm
     '定义预定义常量字段(使字体平滑常数)
     ''' <summary>
-    ''' This binds to the ANSI entry point, and every parameter is declared as a VB.NET Long, which
-    ''' is 64 bits wide.
+    ''' This binds to the ANSI entry point, and the UINT parameters are declared as 32-bit
+    ''' Integer values.
     ''' </summary>
-    Public Declare Function SystemParametersInfo Lib "user32.dll" Alias "SystemParametersInfoA" (ByVal uiAction As Long, ByVal uiParam As Long, ByRef pvParam As Long, ByVal fWinIni As Long) As Boolean
+    Public Declare Function SystemParametersInfo Lib "user32.dll" Alias "SystemParametersInfoA" (ByVal uiAction As Integer, ByVal uiParam As Integer, ByRef pvParam As Long, ByVal fWinIni As Integer) As Boolean
     ''' <summary>
     ''' Every DC obtained from GetWindowDC has to be handed back through ReleaseDC with the same
     ''' window handle, or each call leaks a GDI device context.
@@ -76,7 +76,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' This returns the system default locale, which can differ from the current user's locale.
     ''' </summary>
-    Private Declare Function GetSystemDefaultLCID Lib "kernel32" () As Long
+    Private Declare Function GetSystemDefaultLCID Lib "kernel32" () As Integer
     '------------初始化单片机字符串-------------------------
     '------------------------------------------
     Dim LED_B_C_F_long As Short
