@@ -35,8 +35,7 @@ Partial Module Module1
             With MainForm
                 .PilText.Rtf = Rtfstr
                 LED_g.Clear(Color.Black)
-                ' Y starts at LED_Ypian + 1. Every glyph offset below is relative to this row,
-                ' except the descender case.
+                ' Y starts at LED_Ypian + 1. Every glyph offset below is relative to this row.
                 POint1.X = 0 : POint1.Y = LED_Ypian + 1
                 Lengthx = MainForm.PilText.TextLength               '显示数据 准备颜色字体
                 Dim j1 As Short = MainForm.PilText.TextLength - 1
@@ -45,7 +44,7 @@ Partial Module Module1
                     .PilText.SelectionLength = 1
                     ' Mono reads RTF colours back unnamed; the known colour makes the comparisons below hold.
                     .PilText.SelectionColor = ColorTranslator.FromOle(ColorTranslator.ToOle(.PilText.SelectionColor))
-                    If Asc(MainForm.PilText.SelectedText) <> 13 Or Asc(MainForm.PilText.SelectedText) <> 10 Then   '如果不选到中 
+                    If Asc(MainForm.PilText.SelectedText) <> 13 And Asc(MainForm.PilText.SelectedText) <> 10 Then   '如果不选到中 
                         ' The font is rebuilt in pixel units, 3 larger than the selection size, so
                         ' it fills the 16-pixel rows.
                         Font1 = New Font(MainForm.PilText.SelectionFont.Name, MainForm.PilText.SelectionFont.Size + 3, MainForm.PilText.SelectionFont.Style, GraphicsUnit.Pixel)
@@ -76,9 +75,8 @@ Partial Module Module1
                                 ' This writes yellow back into the control's selection, so the RTF
                                 ' itself changes, not just this render.
                                 If MainForm.PilText.SelectionColor = Color.White Then MainForm.PilText.SelectionColor = Color.Yellow
-                                ' Descender letters get an absolute Y of -1, not an offset from
-                                ' LED_Ypian.
-                                If MainForm.PilText.SelectedText = "y" Or MainForm.PilText.SelectedText = "j" Or MainForm.PilText.SelectedText = "g" Or MainForm.PilText.SelectedText = "p" Or MainForm.PilText.SelectedText = "q" Then Xy1.Y = -1
+                                ' Descender letters sit two rows higher, at -1 when LED_Ypian is 0.
+                                If MainForm.PilText.SelectedText = "y" Or MainForm.PilText.SelectedText = "j" Or MainForm.PilText.SelectedText = "g" Or MainForm.PilText.SelectedText = "p" Or MainForm.PilText.SelectedText = "q" Then Xy1.Y = POint1.Y - 2
                                 gString = MainForm.PilText.SelectedText
                                 If MainForm.PilText.SelectedText = "j" Then
                                     Xy1.X = Xy1.X + 1
@@ -207,6 +205,7 @@ Partial Module Module1
                                 POint1.X = POint1.X + (size1.Width - size2.Width + 1)
                             End If
                         End If
+                        Font1.Dispose()
 
                     End If
                     ' Pushing i past the end stops the loop once the line is past 348. Characters
@@ -260,6 +259,7 @@ Partial Module Module1
             ' handed on or displayed.
             LED_g.Dispose()
             Lgata.Dispose()
+            If LED_gc IsNot Nothing Then LED_gc.Dispose()
         End If
     End Function
     ' 图片 闪 
@@ -294,9 +294,9 @@ Partial Module Module1
             For j = 0 To 15
                 Col21 = Led_Swap.GetPixel(j, k)
                 c1 = Col21.ToArgb
-                ' &HFF000000 is the signed Integer for opaque black. Any pixel whose ARGB value is
-                ' greater, which includes every opaque non-black pixel, gets redrawn.
-                If c1 > &HFF000000 Then                                               '画边框线
+                ' &HFF000000 is the signed Integer for opaque black. Every opaque non-black pixel
+                ' is redrawn; transparent pixels stay black.
+                If c1 > &HFF000000 And Col21.A = 255 Then                                               '画边框线
                     ' Rows 0–4, 5–9 and 10–15 each get their own pen, so multi-colour choices show
                     ' as three horizontal bands.
                     If k >= 0 And k < 5 Then
@@ -312,6 +312,8 @@ Partial Module Module1
                 End If
             Next
         Next
+        If Id >= 115 Then Led_Swap.Dispose()
+        Led_gt.Dispose()
         Picflash = Led_Swa
 
     End Function
@@ -362,6 +364,8 @@ Partial Module Module1
             Next
         Next
 
+        g.Dispose()
+        g2.Dispose()
         TxeBit1 = Led_ZSwap
         Exit Function
 Line1:
