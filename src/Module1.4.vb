@@ -85,6 +85,7 @@ Partial Module Module1
         If RRR < 348 Then
             Dim Bitma1 As New Bitmap(352, 16), g1 As Graphics
             g1 = Graphics.FromImage(Bitma1)
+            g1.Clear(Color.Black)
             Dim Pi As Integer = 348 - RRR
             ' Character 11 of DataRTF_Data set to 1 centres the text and character 12 set to 1
             ' right-aligns it within 348 pixels. For example, a 100-pixel string gives Pi = 248
@@ -98,9 +99,11 @@ Partial Module Module1
             Else
                 Bit_Me = Bittmpz
             End If
+            g1.Dispose()
         Else
             Bit_Me = Bittmpz
         End If
+        g.Dispose()
         Return Bit_Me
     End Function
     '========================================================================================================
@@ -332,7 +335,7 @@ L0:
             ' Type A is switched to B for the call so Pic_ID sets YULAN_Pic directly instead of
             ' calling IP1_Imt, then restored.
             If Old_Type = "A" Then LED_Type = "B"
-            Pic_ID(LED_No, Nothing)
+            Pic_ID(LED_No1, Nothing)
             If Old_Type = "A" Then LED_Type = "A"
 
         End If
@@ -428,13 +431,16 @@ L0:
                 Else
                     Dim bsh As New SolidBrush(MainForm.PilText.SelectionColor)
                     g.DrawString(MainForm.PilText.SelectedText, FF3, bsh, Po.X + 1, Po.Y)
+                    bsh.Dispose()
                     Dim ss As Size = TextRenderer.MeasureText(g, "DD", FF3)
                     Dim s As Size = TextRenderer.MeasureText(g, "D", FF3)
                     Po.X += (ss.Width - s.Width + 1)
                     If Po.X > LED_X Then Po.X = 0
                 End If
             End If
+            FF3.Dispose()
         Next
+        g.Dispose()
         ' The preview slot is LED_No + 1.
         YULAN_Pic(LED_No + 1).Image = Bittmpz
     End Function
@@ -541,7 +547,9 @@ L0:
                 Fifletem = Data_RTF_Find(DataRTF_Data, "[PI" & i & "]")
                 ' Missing files are skipped, so TDW_ci counts only the frames actually encoded.
                 If Dir$(Fifletem) <> "" Then
-                    YY_Graphics.DrawImage(Image.FromFile(Fifletem), 0, 0)
+                    Using imgF As Image = Image.FromFile(Fifletem)
+                        YY_Graphics.DrawImage(imgF, 0, 0)
+                    End Using
                     TDW_Data_HID(YY_BMP)
                     TDW_ci = TDW_ci + 1
                 End If
@@ -577,10 +585,12 @@ L0:
                     Bitm.SelectActiveFrame(fs, na)
                     Dim ima10 As Bitmap = New Bitmap(Bitm, Bitm.Width * 1, Bitm.Height * 1)
                     YY_Graphics.DrawImage(ima10, 0, 0)
+                    ima10.Dispose()
                     Dim PIC_ID1 As String = ""
                     TDW_Data_HID(YY_BMP)
                     TDW_ci = TDW_ci + 1
                 Next
+                Bitm.Dispose()
                 Gif_data = Seng_Datas
             End If
         End If
