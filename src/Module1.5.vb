@@ -62,7 +62,7 @@ Partial Module Module1
         If nnn = 3 Then positionstart_Long = MaxTXTGif_Long * 24 + (MaxTXTGif_Long * 10)
         If nnn = 4 Then positionstart_Long = MaxTXTGif_Long * 44 + (MaxTXTGif_Long * 10)
         If nnn = 5 Then positionstart_Long = (MaxTXTGif_Long * 20) + (MaxTXTGif_Long * 10) + 22
-        If nnn = 6 Then positionstart_Long = (MaxTXTGif_Long * 28) + (MaxTXTGif_Long * 10)
+        If nnn = 6 Then positionstart_Long = (MaxTXTGif_Long * 28) + (MaxTXTGif_Long * 10) + 28
         For positionstart As Integer = 1 To positionstart_Long
             Dim nn As Double
             nn = Val(Mid(DataRTF_Data, 17, 2))

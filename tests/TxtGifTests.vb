@@ -65,7 +65,7 @@ Public Class TxtGifTests
                      End Sub)
     End Sub
 
-    ''' <summary>One cycle of each style per text screen: style 0 = 30 + 38 per screen, style 1 = 25 per screen.</summary>
+    ''' <summary>One cycle of each style per text screen: style 0 = 30 + 38 per screen, style 1 = 25 per screen, style 6 = 38 per screen + 28 to slide the last out.</summary>
     <Fact>
     Public Sub TxTGifDataSendsOneCycleOfFramesPerScreen()
         UiThread.Run(Sub()
@@ -77,6 +77,9 @@ Public Class TxtGifTests
                          DataRTF_Data = "800020301100080801052[GTFONT]Arial[GTFONT][GTEXT]AB[GTEXT]"
                          Assert.Equal(25 * 16 * 32, TxTGif_data(1).Length)
                          Assert.Equal(25, TDW_ci)
+                         DataRTF_Data = "800020301100080806052[GTFONT]Arial[GTFONT][GTEXT]AB[GTEXT]"
+                         TxTGif_data(1)
+                         Assert.Equal(66, TDW_ci)
                          ' Style 7 lays no frame over the text: right-aligned "AB" lights only the right half.
                          Dim b As Bitmap = newstm32.My.MyProject.Forms.TXTgifForm.TxT_Gif_Paly2_BMP(1, 1, 1, 1, 2, New Font("Arial", 11), 0, 0, Color.Red, 7)
                          Dim lit = Function(x0 As Integer) Enumerable.Range(x0, 32).Any(Function(x) Enumerable.Range(0, 16).Any(Function(y) b.GetPixel(x, y).R > 158))
