@@ -318,8 +318,6 @@ Partial Module Module1
         Str1 = ""
         Str_T = ""
         BitMap_11 = New System.Drawing.Bitmap(640, 16)
-        BitMap_22 = New System.Drawing.Bitmap(640, 16)
-        BitMap_33 = New System.Drawing.Bitmap(640, 16)
         g = System.Drawing.Graphics.FromImage(BitMap_11)
         BitMap_22 = P_Text(Data_RTF_Find(DataRTF_Data, "[TE00]"), Bcolor1)
         ' TDWX must be read here, between the two P_Text calls. Each call overwrites
@@ -350,6 +348,7 @@ Partial Module Module1
                 g.DrawImage(BitMap_33, 0, 0)
             End If
         End If
+        g.Dispose()
         TDW11 = ""
 
         If TDWX \ 4 < 16 Then
@@ -473,6 +472,7 @@ Partial Module Module1
             ss1 = Mid(MainForm.PilText.Text, 1, 1)
             If ss1 = " " Or ss1 = "" Then
                 DTH_Text_Long = 0
+                g.Dispose()
                 Exit Function
             End If
         End If
@@ -525,7 +525,9 @@ Partial Module Module1
 
                 P1.X += (Tsize.Width - Tsize2.Width)
             End If
+            Font1.Dispose()
         Next
+        g.Dispose()
         DTH_Text_Long = P1.X
     End Function
     Public Function TDW_PIC(ByVal x As Int16, ByVal str1 As String, ByVal font As Drawing.Font, ByVal brush As Drawing.Brush) As System.Drawing.Bitmap
@@ -536,6 +538,7 @@ Partial Module Module1
         TDW_PIC = New Bitmap(x, 18)
         g = Graphics.FromImage(TDW_PIC)
         g.DrawString(str1, font, brush, p1)
+        g.Dispose()
 
     End Function
 
