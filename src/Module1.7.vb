@@ -87,11 +87,13 @@ Partial Module Module1
                 TextRenderer.DrawText(PGG, MainForm.PilText.SelectedText, Font1, point1, MainForm.PilText.SelectionColor)
                 PP.X = PP.X + (W_Size.Width - sz1.Width)
             End If
+            Font1.Dispose()
         Next
 
         DTH_Text_Long = PP.X
 
 L99:
+        PGG.Dispose()
         Return (IM1)
     End Function
 
@@ -686,12 +688,16 @@ COM_Ture_O:
         For pii = 0 To (LED_X \ 16) - 1
             g.DrawImage(bmp, pii * 16, 0)  '先画在内存的图片上
         Next
+        g.Dispose()
+        bmp.Dispose()
 
         Return (bmp2)
 Txt_Gif_Data_Error:
         ' On any error the caller gets a new LED_X+2 by LED_Y+2 bitmap instead of bmp2.
         bmp2 = New Bitmap(LED_X + 2, LED_Y + 2)
+        g = Graphics.FromImage(bmp2)
         g.Clear(Color.Black)
+        g.Dispose()
         Return (bmp2) '  强行清一个表的黑色
     End Function
 
