@@ -80,7 +80,7 @@ OCERR:
         AX = InStr(RTF2, ZTStr)
         BX = InStrRev(RTF2, ZTStr)
         LL = ZTStr.Length
-        If AX <> 0 And BX <> 0 Then
+        If AX <> 0 And BX <> 0 And BX - AX >= LL Then
             ' Returns the text between the first and last ZTStr, or "" when ZTStr is missing.
             Data_RTF_Find = Mid(RTF2, AX + LL, BX - AX - LL)
         End If
@@ -251,6 +251,7 @@ OCERR:
             ZK1_ZK = HEX_to_BIN(Mid(Zk_c, L * 2 + 1, 2))
             For H = 0 To 7
                 If Mid(ZK1_ZK, H + 1, 1) = "1" Then
+                    Pen11.Dispose()
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
@@ -259,12 +260,17 @@ OCERR:
                 End If
             Next
         Next
+        Pen11.Dispose()
+        gr.Dispose()
         TxT_ZK_Bit1_EN = bmp
         Exit Function
 QQS:
+        If Pen11 IsNot Nothing Then Pen11.Dispose()
+        If gr IsNot Nothing Then gr.Dispose()
         bmp = New Bitmap(8, 11)
         gr1 = Graphics.FromImage(bmp)
         gr1.Clear(System.Drawing.Color.Black)
+        gr1.Dispose()
         TxT_ZK_Bit1_EN = bmp
     End Function
     '将指定的文本成生字库数组提供给LED显示
@@ -310,6 +316,7 @@ QQS:
             ZK1_ZK = HEX_to_BIN(Mid(Zk_c, H * 4 + 1, 4))
             For L = 0 To 10
                 If Mid(ZK1_ZK, L + 1, 1) = "1" Then
+                    Pen11.Dispose()
                     Pen11 = New Pen(System.Drawing.Color.Red)
                     Pen11.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
                     Pen11.Width = 1
@@ -317,12 +324,17 @@ QQS:
                 End If
             Next
         Next
+        Pen11.Dispose()
+        gr.Dispose()
         TxT_ZK_Bit1_ZW = bmp
         Exit Function
 QQS:
+        If Pen11 IsNot Nothing Then Pen11.Dispose()
+        If gr IsNot Nothing Then gr.Dispose()
         bmp = New Bitmap(11, 11)
         gr1 = Graphics.FromImage(bmp)
         gr1.Clear(System.Drawing.Color.Black)
+        gr1.Dispose()
         TxT_ZK_Bit1_ZW = bmp
     End Function
     '将指定的Str文本串生成位Bitmap给LED
@@ -371,10 +383,14 @@ QQS:
             ' Asc is negative for double-byte characters, which use the Chinese font. Every other
             ' character is 8 pixels wide.
             If Asc(zh) >= 0 Then
-                GR_2.DrawImage(TxT_ZK_Bit1_EN(zh), iO + XXP, 0)
+                Using glyph As Bitmap = TxT_ZK_Bit1_EN(zh)
+                    GR_2.DrawImage(glyph, iO + XXP, 0)
+                End Using
                 iO = iO + 8
             Else
-                GR_2.DrawImage(TxT_ZK_Bit1_ZW(zh), iO + XXP, 0)
+                Using glyph As Bitmap = TxT_ZK_Bit1_ZW(zh)
+                    GR_2.DrawImage(glyph, iO + XXP, 0)
+                End Using
                 ' Type 1 advances 12 pixels per wide glyph, otherwise 11. Anything drawn past
                 ' LED_XXs is clipped.
                 If Type = 1 Then '"1"紧密 
@@ -385,6 +401,7 @@ QQS:
             End If
 XCS_1:
         Next
+        GR_2.Dispose()
         TXT_ZK_BMP = BMP_Pic
     End Function
 End Module
