@@ -69,7 +69,7 @@ Public Class OFF_ON
             ZktextTool.Text = GetINI("B&T", "B&TTRLABEL12", "", LanguageFile)
             Button2.Enabled = True
         End If
-        ' A one-byte "EE" reply re-enables Button1.
+        ' A one-byte "EE" reply re-enables both buttons.
         If strData = "EE" Then
             If SerialPort2.IsOpen Then
                 SerialPort2.Close()
@@ -77,6 +77,7 @@ Public Class OFF_ON
             Timer1.Enabled = False
             ZktextTool.Text = GetINI("B&T", "B&TTRLABEL12", "", LanguageFile)
             Button1.Enabled = True
+            Button2.Enabled = True
         End If
         ' Cleared on every call so the next reply starts empty.
         strData = ""
@@ -206,6 +207,7 @@ Public Class OFF_ON
         Exit Sub
 Err:
         ZktextTool.Text = GetINI("COMtext", "COM_Text12", "", LanguageFile)
+        If SerialPort2.IsOpen Then SerialPort2.Close()
         Button2.Enabled = True
         Timer1.Enabled = False
         Exit Sub
@@ -244,6 +246,7 @@ Err:
         Exit Sub
 Err:
         ZktextTool.Text = GetINI("COMtext", "COM_Text12", "", LanguageFile)
+        If SerialPort2.IsOpen Then SerialPort2.Close()
         Button1.Enabled = True
         Timer1.Enabled = False
         Exit Sub
