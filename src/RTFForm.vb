@@ -21,6 +21,10 @@ Public Class RTFForm
 
     '//开辟线程
     Private Sub ThreadFunction()
+        If mythread IsNot Nothing AndAlso mythread.IsAlive Then
+            mythread.Abort()
+            mythread.Join()
+        End If
         mythread = New Thread(AddressOf DoScanThread)
         '参数用(AddressOf 函数名)来代替
         mythread.Start()
@@ -69,7 +73,7 @@ Public Class RTFForm
             MainForm.PilText.SelectionLength = 1
             ' Mono reads RTF colours back unnamed; the known colour makes the comparisons below hold.
             MainForm.PilText.SelectionColor = ColorTranslator.FromOle(ColorTranslator.ToOle(MainForm.PilText.SelectionColor))
-            If (Asc(MainForm.PilText.SelectedText) <> 13) Or (Asc(MainForm.PilText.SelectedText) <> 10) Then
+            If (Asc(MainForm.PilText.SelectedText) <> 13) And (Asc(MainForm.PilText.SelectedText) <> 10) Then
                 Dim ff3 As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak
                 ' The preview font is 3 units larger than the RTF size and uses pixels rather than
                 ' points.
@@ -112,10 +116,10 @@ Public Class RTFForm
                         If MainForm.PilText.SelectionColor = Color.White Then
                             MainForm.PilText.SelectionColor = Color.Yellow
                         End If
-                        ' Letters with descenders are drawn one row higher so their tails stay
-                        ' inside the 11 rows.
+                        ' Letters with descenders are drawn two rows higher, at -1 when LED_Ypian
+                        ' is 0, so their tails stay inside the 11 rows.
                         If MainForm.PilText.SelectedText = "y" Or MainForm.PilText.SelectedText = "j" Or MainForm.PilText.SelectedText = "g" Or MainForm.PilText.SelectedText = "p" Or MainForm.PilText.SelectedText = "q" Then
-                            p1.Y = -1
+                            p1.Y = i.Y - 2
                         End If
                         io = MainForm.PilText.SelectedText
 
@@ -317,10 +321,12 @@ err123:
                     End If
 
                     g.DrawString(MainForm.PilText.SelectedText, lfont, sbbb1, i.X + 1, i.Y)
+                    sbbb1.Dispose()
                     i.X = i.X + (sse.Width - sss.Width + 1)
 
 out123:
                 End If
+                lfont.Dispose()
             End If
 
 
@@ -330,6 +336,10 @@ out123:
         ' border.
         bp_y = New Bitmap(bp, 88, 22)
         Me.PictureBox2.Image = bp_y
+        g.Dispose()
+        g1.Dispose()
+        bp.Dispose()
+        bpp.Dispose()
         ReduceMemory()
 
 ' Both normal completion and any error reach this line. That sets YL_ini_Ture back to True, so
@@ -489,6 +499,7 @@ err:
         On Error GoTo err
         mythread.Abort()
 err:
+        On Error GoTo 0
 
         Dim Data_Count As Integer
         ' The previous header keeps its characters 2 to 9, and the first is forced to "1", so
