@@ -174,7 +174,7 @@ Partial Class SysForm
         '
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Items.AddRange(New Object() {"RS232", "RS484"})
+        Me.ComboBox1.Items.AddRange(New Object() {"RS232", "RS485"})
         Me.ComboBox1.Location = New System.Drawing.Point(71, 29)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(69, 23)
