@@ -36,12 +36,13 @@ Public Class SysForm
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim s As Integer
         s = SerialPort1.BytesToRead  '获取接收缓冲区大小 
-        ReDim mRecvByte(s - 1)       '调整接收缓冲区大小 
-        SerialPort1.Read(mRecvByte, 0, s)
-        BeginInvoke(New EventHandler(AddressOf ONMLoadB), SerialPort1.BytesToRead)
+        Dim buf(s - 1) As Byte       '调整接收缓冲区大小 
+        SerialPort1.Read(buf, 0, s)
+        BeginInvoke(New EventHandler(AddressOf ONMLoadB), buf, EventArgs.Empty)
     End Sub
 
     Sub ONMLoadB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        mRecvByte = sender
         For i = 0 To UBound(mRecvByte)
             ' Each byte becomes two upper-case hex digits, and values under 16 get a leading zero:
             ' 10 gives "0A". strData builds up across events until a reply matches.
@@ -72,6 +73,7 @@ Public Class SysForm
                 strData = ""
             End If
         End If
+        If strData.Length >= 16 Then strData = ""
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
