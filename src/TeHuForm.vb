@@ -112,7 +112,7 @@ Partial Public Class TeHuForm
         End If
         ' Dwell times below 10 get a leading zero to keep two columns, so "5" is stored as "05".
         If Val(TeHuTime.Text) < 10 Then
-            Tmp_Strings = Tmp_Strings + "0" + TeHuTime.Text
+            Tmp_Strings = Tmp_Strings + "0" + CStr(Val(TeHuTime.Text))
         Else
             Tmp_Strings = Tmp_Strings & TeHuTime.Text
         End If
@@ -198,6 +198,8 @@ Partial Public Class TeHuForm
         If gg11 = 2 Then sp1 = Drawing.Brushes.Lime
         Dim p0 As New PointF(0, 0)
         gccut.DrawString(sp2, sp0, sp1, p0)
+        sp0.Dispose()
+        gccut.Dispose()
 
         TeHu__Pil = defau
 
@@ -255,6 +257,8 @@ Partial Public Class TeHuForm
         If gg11 = 2 Then sp3 = Drawing.Brushes.Lime
         Dim p0 As New PointF(0, 0)
         gccut.DrawString(sp1, sp0, sp3, p0)
+        sp0.Dispose()
+        gccut.Dispose()
 
         TeHu__Pil1 = defau
         ' The dwell time cannot be chosen when the preview text is wider than LED_X.
@@ -295,12 +299,12 @@ Partial Public Class TeHuForm
             End Select
         End If
 
-        PictureBox1.Image = TeHu__Pil1()
+        Call Set_Preview(TeHu__Pil1())
         Dim data_timer As Integer
     End Sub
 
     Private Sub TH2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TH2.CheckedChanged, Tetext1.TextChanged, Hutext1.TextChanged
-        PictureBox1.Image = TeHu__Pil1()                                            '温湿度的图片
+        Call Set_Preview(TeHu__Pil1())                                            '温湿度的图片
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -362,11 +366,17 @@ Partial Public Class TeHuForm
 
     Private Sub XiuZ1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles XiuZ1.ValueChanged
         T_Xiu_data = XiuZ1.Value
-        PictureBox1.Image = TeHu__Pil1()
+        Call Set_Preview(TeHu__Pil1())
     End Sub
 
     Private Sub XiuZ2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles XiuZ2.ValueChanged
         H_Xiu_data = XiuZ2.Value
-        PictureBox1.Image = TeHu__Pil1()
+        Call Set_Preview(TeHu__Pil1())
+    End Sub
+
+    Private Sub Set_Preview(ByVal bmp As Bitmap)
+        Dim old As Image = PictureBox1.Image
+        PictureBox1.Image = bmp
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 End Class
