@@ -505,6 +505,8 @@ Public Class TimerForm
         xy = xy & xz
         drawLocation = New PointF(0.0F, 0.0F)
         MyPicture.DrawString(xy, Myfont, MyBrush, drawLocation)
+        MyPicture.Dispose()
+        Myfont.Dispose()
         Timer_Pil = pilt
     End Function
     ''' <summary>
@@ -679,6 +681,8 @@ Public Class TimerForm
         xy = xy & xz
         drawLocation = New PointF(0.0F, 0.0F)
         MyPicture.DrawString(xy, Myfont, MyBrush, drawLocation)
+        MyPicture.Dispose()
+        Myfont.Dispose()
         If Text_Qu(xy) > LED_X Then
             STTime.Enabled = False
         Else
@@ -686,9 +690,15 @@ Public Class TimerForm
         End If
         Timer_Pil1 = pilt
     End Function
+    Private Sub Preview_Set()
+        Dim pic As Bitmap = Timer_Pil1()
+        Dim old As Image = PictureBox1.Image
+        PictureBox1.Image = pic
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
     Private Sub To2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles To2.CheckedChanged, To4.CheckedChanged, To7.CheckedChanged, To10.CheckedChanged, To9.CheckedChanged, To6.CheckedChanged, To5.CheckedChanged, To3.CheckedChanged, Timetext1.TextChanged
         If Timer_Judge = True Then
-            PictureBox1.Image = Timer_Pil1()
+            Preview_Set()
         End If
     End Sub
 
@@ -707,7 +717,7 @@ Public Class TimerForm
             End Select
         End If
         If Timer_Judge = True Then
-            PictureBox1.Image = Timer_Pil1()
+            Preview_Set()
         End If
     End Sub
 
@@ -717,7 +727,7 @@ Public Class TimerForm
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If To10.Checked = True Then
-            PictureBox1.Image = Timer_Pil1()
+            Preview_Set()
         End If
     End Sub
     ''' <summary>
