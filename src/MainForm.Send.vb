@@ -608,7 +608,7 @@ Errorzxz:
     End Sub
 
     ' The serial send's text rows: drawn and cut into screens as for the USB sign (Txt_Frames,
-    ' Txt_HID in MainForm.7.vb), the screens' data in Seng_Datas and their count in PingShu.
+    ' Txt_HID in MainForm.HidData.vb), the screens' data in Seng_Datas and their count in PingShu.
     Public Sub Fa_LEDclear()
         Seng_Datas = ""
     End Sub
