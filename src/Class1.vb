@@ -1,5 +1,5 @@
 ''' <summary>
-''' Windows-style INI file access in managed code, for GetINI and WriteINI (Module1.2.vb).
+''' Windows-style INI file access in managed code, for GetINI and WriteINI (Module1.Settings.vb).
 ''' A missing file, section or key reads as "".
 ''' </summary>
 Public Class Class1
