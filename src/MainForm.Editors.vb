@@ -74,7 +74,7 @@ Partial Public Class MainForm
     Private Function IconFromBitmap(ByVal bmp As Bitmap) As System.Drawing.Icon
         Dim h As IntPtr = bmp.GetHicon
         Try
-            Return CType(System.Drawing.Icon.FromHandle(h).Clone(), System.Drawing.Icon)
+            Return System.Drawing.Icon.FromHandle(h).Clone()
         Finally
             If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(h)
         End Try
