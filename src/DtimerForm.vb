@@ -650,13 +650,11 @@ Public Class DtimerForm
     ''' the button countdown.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim OldImage As Image = PictureBox1.Image
         If JS1.Checked = True Then
-            PictureBox1.Image = DTimer_Pil1()
+            Preview_Set(PictureBox1, DTimer_Pil1())
         Else
-            PictureBox1.Image = DTimer_Pil1DS()
+            Preview_Set(PictureBox1, DTimer_Pil1DS())
         End If
-        If OldImage IsNot Nothing Then OldImage.Dispose()
 
 
     End Sub

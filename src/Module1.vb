@@ -723,6 +723,15 @@ L0:
 
     End Function
 
+    ''' <summary>
+    ''' Shows a freshly drawn preview in box and lets go of the image it replaces.
+    ''' </summary>
+    Public Sub Preview_Set(ByVal box As PictureBox, ByVal img As Image)
+        Dim old As Image = box.Image
+        box.Image = img
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
+
     Public LanguageFile As String ' 語言包
 
 End Module

@@ -80,7 +80,6 @@ Public Class TXTgifForm
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim st As Short = GifAction.SelectedIndex
-        Dim OldImage As Image = PictureBox1.Image
         If GifPi = Choose(st + 1, 1, 15, 14, 12, 22, 1, 1) And GifHold < 10 Then
             GifHold += 1
         Else
@@ -90,8 +89,7 @@ Public Class TXTgifForm
             MainForm.TextBox1.Text = TextBox1.Text
             If GifPi = Choose(st + 1, 15, 1, 1, 1, 1, 11, 1) Then GifPii = GifPii Mod TxTGif_Long() + 1
         End If
-        PictureBox1.Image = TxT_Gif_Paly2_BMP(GifPi, GifPii, 0, GifPi, TxTGif_Al(), MainForm.TextBox1.Font, X_ID.Value, Y_ID.Value, Colord(Color1.SelectedIndex), st)
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        Preview_Set(PictureBox1, TxT_Gif_Paly2_BMP(GifPi, GifPii, 0, GifPi, TxTGif_Al(), MainForm.TextBox1.Font, X_ID.Value, Y_ID.Value, Colord(Color1.SelectedIndex), st))
     End Sub
 
     ''' <summary>The font sent: size index + 6 points, as TxTGif_data and Program_ini read it.</summary>

@@ -299,12 +299,12 @@ Partial Public Class TeHuForm
             End Select
         End If
 
-        Call Set_Preview(TeHu__Pil1())
+        Preview_Set(PictureBox1, TeHu__Pil1())
         Dim data_timer As Integer
     End Sub
 
     Private Sub TH2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TH2.CheckedChanged, Tetext1.TextChanged, Hutext1.TextChanged
-        Call Set_Preview(TeHu__Pil1())                                            '温湿度的图片
+        Preview_Set(PictureBox1, TeHu__Pil1())                                            '温湿度的图片
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -366,17 +366,11 @@ Partial Public Class TeHuForm
 
     Private Sub XiuZ1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles XiuZ1.ValueChanged
         T_Xiu_data = XiuZ1.Value
-        Call Set_Preview(TeHu__Pil1())
+        Preview_Set(PictureBox1, TeHu__Pil1())
     End Sub
 
     Private Sub XiuZ2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles XiuZ2.ValueChanged
         H_Xiu_data = XiuZ2.Value
-        Call Set_Preview(TeHu__Pil1())
-    End Sub
-
-    Private Sub Set_Preview(ByVal bmp As Bitmap)
-        Dim old As Image = PictureBox1.Image
-        PictureBox1.Image = bmp
-        If old IsNot Nothing Then old.Dispose()
+        Preview_Set(PictureBox1, TeHu__Pil1())
     End Sub
 End Class

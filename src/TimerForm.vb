@@ -690,15 +690,9 @@ Public Class TimerForm
         End If
         Timer_Pil1 = pilt
     End Function
-    Private Sub Preview_Set()
-        Dim pic As Bitmap = Timer_Pil1()
-        Dim old As Image = PictureBox1.Image
-        PictureBox1.Image = pic
-        If old IsNot Nothing Then old.Dispose()
-    End Sub
     Private Sub To2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles To2.CheckedChanged, To4.CheckedChanged, To7.CheckedChanged, To10.CheckedChanged, To9.CheckedChanged, To6.CheckedChanged, To5.CheckedChanged, To3.CheckedChanged, Timetext1.TextChanged
         If Timer_Judge = True Then
-            Preview_Set()
+            Preview_Set(PictureBox1, Timer_Pil1())
         End If
     End Sub
 
@@ -717,7 +711,7 @@ Public Class TimerForm
             End Select
         End If
         If Timer_Judge = True Then
-            Preview_Set()
+            Preview_Set(PictureBox1, Timer_Pil1())
         End If
     End Sub
 
@@ -727,7 +721,7 @@ Public Class TimerForm
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If To10.Checked = True Then
-            Preview_Set()
+            Preview_Set(PictureBox1, Timer_Pil1())
         End If
     End Sub
     ''' <summary>
