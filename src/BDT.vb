@@ -41,7 +41,7 @@ Public Class BDT
                     WriteINI("System", "LED_Brightness", 0, SySpath)
 
                 Else
-                    WriteINI("System", "LED_Brightness", TBar1.Value, SySpath)
+                    WriteINI("System", "LED_Brightness", TBar1.Value + 1, SySpath)
                 End If
                 If Che1.Checked Then
                     WriteINI("System", "LED_Timer status", 1, SySpath)
@@ -140,7 +140,7 @@ Public Class BDT
                     WriteINI("System", "LED_Brightness", 0, SySpath)
 
                 Else
-                    WriteINI("System", "LED_Brightness", TBar1.Value, SySpath)
+                    WriteINI("System", "LED_Brightness", TBar1.Value + 1, SySpath)
                 End If
                 If Che1.Checked Then
                     WriteINI("System", "LED_Timer status", 1, SySpath)
@@ -251,12 +251,12 @@ Public Class BDT
         SerialPort2.Parity = IO.Ports.Parity.None
         SerialPort2.StopBits = IO.Ports.StopBits.One
         ' A stored 0 is read back as automatic brightness, and any other value is the bar
-        ' position.
+        ' position plus 1, as in the byte sent to the sign.
         If GetINI("System", "LED_Brightness", "", SySpath) = 0 Then
             Au1.Checked = True
         Else
             Sd1.Checked = True
-            TBar1.Value = GetINI("System", "LED_Brightness", "", SySpath)
+            TBar1.Value = GetINI("System", "LED_Brightness", "", SySpath) - 1
             BLa1.Text = (TBar1.Value + 1) * 10 & "%"
         End If
         If GetINI("System", "LED_Timer status", "", SySpath) = 1 Then

@@ -36,6 +36,13 @@ Public Class SignSettingsTests
                                  Assert.Equal(v = 2, b.Che1.Checked)
                                  If v = 2 Then Assert.Equal(New TimeSpan(2, 30, 0), b.D01.Value.TimeOfDay)
                              Next
+                             ' The lowest level, 10%, is kept for the next opening.
+                             b.TBar1.Value = 0
+                             Ask(sign, b.Button2, "BA")
+                             b.Close()
+                             f.BDTTool1.PerformClick()
+                             b = newstm32.My.MyProject.Forms.BDT
+                             Assert.Equal(0, b.TBar1.Value)
                              b.Close()
                          End Using
                          Assert.True(f.Enabled)
