@@ -16,7 +16,7 @@ Partial Module Module1
     Public LED_Page, LED_Y_ID, LED_X_Zk, LED_ID As Integer
 
     ''' <summary>
-    ''' Slot 30 holds the line count that Find_Lins_Data writes.
+    ''' Slot 30 holds the line count that Find_Lins_Data writes, so it keeps at most 30 lines.
     ''' </summary>
     Public TXT_ZK_String(31) As String
 
@@ -385,7 +385,8 @@ L0:
     ''' <summary>
     ''' Draws one Cyrillic glyph at a fixed width of 6. ZK_LED_Data_RN holds 64 '0'/'1' characters
     ''' per code from U+0410, as eight rows of eight, and only the first six columns are drawn.
-    ''' Example: U+0411 starts at char 65.
+    ''' Example: U+0411 starts at char 65. Ё, which comes before U+0410, takes the slot of U+0450,
+    ''' between я and ё.
     ''' </summary>
     Public Function TxT_ZK_Bit1_RN(ByVal str As Char, ByVal color1 As Color) As Bitmap
         '   制作字模的点阵结果，相当于led程序接受16进制的结果
@@ -409,7 +410,7 @@ L0:
 
         ZK_LED = 6
         LED_X_Zk = 6 ' 获得宽度
-        tecu = Mid(ZK_LED_Data_RN, (AscW(str) - 1040) * 64 + 1, 64)
+        tecu = Mid(ZK_LED_Data_RN, (IIf(str = "Ё", 1104, AscW(str)) - 1040) * 64 + 1, 64)
 
         Dim kgif As Integer = 0
         Dim DAGIF As String
@@ -495,8 +496,8 @@ L0:
 
     ''' <summary>
     ''' Returns the longest prefix whose summed table widths stay within LED_X, and the first
-    ''' overflowing character ends the scan. Example: LED_X 20 with widths 6, 6, 6, 6 keeps three
-    ''' characters (18).
+    ''' overflowing character ends the scan. As in ZK_String_Long, a character outside 1–127
+    ''' counts 6. Example: LED_X 20 with widths 6, 6, 6, 6 keeps three characters (18).
     ''' </summary>
     Public Function ZK_String_Long_L(ByVal Str As String) As String
         ' 获取字符串的长度
@@ -509,7 +510,7 @@ L0:
 
 
             ' 多出一個寬度
-            If Asc(ThN) > 0 Then
+            If Asc(ThN) < 128 And Asc(ThN) > 0 Then
                 strXX += CInt(Mid(ZK_LED_Data, Asc(ThN) * 2 + 1, 2))
             Else
                 strXX += 6
@@ -629,7 +630,9 @@ L0:
                         Exit Do
                     Else
                         sstr += THD
-                        i += THD.Length
+                        ' The next word starts after the space that ended this one, counting the
+                        ' characters Find_String_Lins dropped.
+                        i = If(InStr(i, TExt, " ") = 0, TExt.Length, InStr(i, TExt, " ")) + 1
                     End If
                 End If
 
@@ -638,9 +641,8 @@ L0:
 
             TXT_ZK_String(HHH) = sstr
             HHH += 1
+            If HHH = 30 Then Exit For
             i = i - 1
-
-            i += 1
 
         Next
 

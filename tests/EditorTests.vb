@@ -120,6 +120,28 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub LedFontRowsWrapByGlyphWidthsAndYoHasItsGlyph()
+        UiThread.Run(Sub()
+                         ZK_LED_Data = Replace(Space(128), " ", "06") & Replace(Space(128), " ", "01")
+                         ZK_LED_Data_RN = StrDup(4096, "0"c) & StrDup(64, "1"c)
+                         Try
+                             LED_X = 30
+                             Find_Lins_Data("ABC DEF")
+                             Assert.Equal({"ABC ", "DEF", "2"}, {TXT_ZK_String(0), TXT_ZK_String(1), TXT_ZK_String(30)})
+                             Find_Lins_Data("A" & vbTab & "B CD")
+                             Assert.Equal({"AB ", "CD"}, {TXT_ZK_String(0), TXT_ZK_String(1)})
+                             LED_X = 12
+                             Find_Lins_Data(Replace(Space(40), " ", "A "))
+                             Assert.Equal("30", TXT_ZK_String(30))
+                             Assert.Equal("Aé", ZK_String_Long_L("Aéé"))
+                             Assert.Equal(48, Lit(TxT_ZK_Bit1_RN("Ё"c, Color.Red), Color.Red))
+                         Finally
+                             ZK_LED_Data = "" : ZK_LED_Data_RN = ""
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GifOkStoresTheFileAndReopeningChargesItsFramesAgainstTheSpace()
         UiThread.Run(Sub()
                          Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "i5test.gif")
