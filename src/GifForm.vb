@@ -53,7 +53,7 @@ Public Class GifForm
             sFile = filePath(0)
             Call Gif_Yu_ADD(sFile)
             ' When the balance goes negative, the file is rejected and the balance resets to 12K
-            ' or 120K.
+            ' or 4K, as at load.
             If Gif_Yu_data < 0 Then
                 Gif_Last = 0
                 If MessageBox.Show(GetINI("B&T", "B&TTRLABEL22", "", LanguageFile), GetINI("Botext", "TIPS1", "", LanguageFile), MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
@@ -61,8 +61,8 @@ Public Class GifForm
                         Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":12K"
                         Gif_Yu_data = 12
                     Else
-                        Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":120K"
-                        Gif_Yu_data = 120
+                        Label1.Text = GetINI("B&T", "B&TTRLABEL21", "", LanguageFile) & ":4K"
+                        Gif_Yu_data = 4
                     End If
                 End If
             Else
