@@ -610,9 +610,9 @@ L0:
                         Exit Do
                     Else
                         sstr += THD
-                        i += THD.Length
-                        ' The extra 1 or 2, chosen by ICT_L, steps over the line break in the
-                        ' source. THD counts only the characters Find_String_Lins kept.
+                        ' THD ends in the vbCr that stands for the LF. The 1 or 2 below, chosen by
+                        ' ICT_L, steps over the whole line break in the source instead.
+                        i += THD.Length - 1
                         If ICT_L = 1 Then
                             i += 1
                         Else

@@ -130,6 +130,8 @@ Public Class EditorTests
                              Assert.Equal({"ABC ", "DEF", "2"}, {TXT_ZK_String(0), TXT_ZK_String(1), TXT_ZK_String(30)})
                              Find_Lins_Data("A" & vbTab & "B CD")
                              Assert.Equal({"AB ", "CD"}, {TXT_ZK_String(0), TXT_ZK_String(1)})
+                             Find_Lins_Data("AB" & vbCrLf & "CD")
+                             Assert.Equal({"AB" & vbCr, "CD"}, {TXT_ZK_String(0), TXT_ZK_String(1)})
                              LED_X = 12
                              Find_Lins_Data(Replace(Space(40), " ", "A "))
                              Assert.Equal("30", TXT_ZK_String(30))
